@@ -1,0 +1,834 @@
+Imports System.IO
+
+Partial Public Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Private Sub RejectClick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RejectClick.Click
+        Dim CallId As String, i As Integer, logMode As String
+        Dim temp2, temp5, temp6, temp7 As String
+        Dim sOutstr, callFileName As String
+        Dim fs1 As StreamWriter
+        Dim bRetCode As Boolean
+
+        i = ListIncomingCall.SelectedIndex
+        If (i = -1) Then Return
+
+        ' ListIncomingCallIds must stay index-parallel to ListIncomingCall, since the shown row
+        ' picks the SIP call id.
+        CallId = ListIncomingCallIds.Items.Item(i)
+        bRetCode = VaxSIPUserAgentOCX.RejectCall(CallId)
+        ' When the reject fails, no log line is written and the form state is left as it was.
+        If (bRetCode = False) Then
+            ErrorMessages()
+        Else
+            StopTone()
+
+            temp7 = "NO CID"
+            ' The caller number is read while the row is still selected, because
+            ' RemoveCallIdFromList can leave SelectedIndex at -1.
+            If (ListIncomingCall.SelectedIndex = 0) Then
+                temp7 = cidLogNum1.Text
+            End If
+            If (ListIncomingCall.SelectedIndex = 1) Then
+                temp7 = cidLogNum2.Text
+            End If
+
+            RemoveCallIdFromList(CallId)
+            If (ListIncomingCall.SelectedIndex = -1) And (ListIncomingCall.Items.Count > 0) Then ListIncomingCall.SelectedIndex = 0
+
+            Statustxt.Text = ""
+            RejectClick.Visible = False
+            PopUrlClick.Visible = False
+            EditPhoneNo.Text = ""
+
+            Dim DateAndTime As Date
+            DateAndTime = Date.Now
+            Dim aTime, aDate, temp4, callLength As String
+
+            temp4 = "hh:mm tt"
+            ' The "/" in this format is replaced by the current culture's date separator. "hh" is
+            ' a 12-hour clock and "tt" adds the AM/PM mark, as in "03:07 PM".
+            temp6 = "MM/dd/yy"
+            aTime = DateAndTime.ToString(temp4)
+            aDate = DateAndTime.ToString(temp6)
+
+            callLength = "0"
+            If (cidLine1.Text = "Line-1 : FREE") And (cidLine2.Text = "Line-2 : FREE") Then
+                callLength = calllenLab.Text
+            End If
+            If (cidLine1.Text = "Line-1 : BUSY") And (cidLine2.Text = "Line-2 : FREE") Then
+                callLength = calllenLab1.Text
+            End If
+
+            ' The hang-up handlers log whatever wdir holds, so after a reject they log "I" until
+            ' wdir is changed.
+            wdir = "I"
+
+            callt1.Text = "M"
+
+            ' This also changes the shared namee field, so later log lines see "NA" until it is
+            ' set again.
+            If (namee = "") Then namee = "NA"
+
+            logMode = "1"
+            ' Field order is milTxT, caller number, length, name, date, time, direction, mode. A
+            ' reject always logs length 0 and mode "1".
+            sOutstr = milTxT.Text + "," + temp7 + ",0," + Trim(namee) + "," + aDate + "," + aTime + "," + wdir + "," + logMode
+
+            ' open call log
+            callFileName = "C:\powerdialer\logs\" + dateTxT.Text + "calllog.csv"
+            ' The second argument appends to the file and creates it when missing. A missing logs
+            ' folder throws here with no handler, after the call is already rejected.
+            fs1 = New StreamWriter(callFileName, True)
+            fs1.WriteLine(sOutstr)
+            fs1.Close()
+            ' The same line goes to a second file whose name also holds dayTxT, so both files must
+            ' get every record.
+            callFileName = "C:\powerdialer\logs\" + dateTxT.Text + dayTxT.Text + "calllog.csv"
+            fs1 = New StreamWriter(callFileName, True)
+            fs1.WriteLine(sOutstr)
+            fs1.Close()
+            callt1.Text = ""
+            CallStateTxT.Text = ""
+            CIDNameLab.Text = ""
+            callName.Text = ""
+        End If
+
+    End Sub
+
+    Private Sub PopUrlClick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PopUrlClick.Click
+
+        ' Any failure in Process.Start is skipped without a message.
+        On Error Resume Next
+        Dim l1, l2, l3, ul As String
+        Dim s1 As String = ""
+        Dim t2, t3 As String
+        Dim uf1 As String = ""
+        ' With no caller number, no page is opened.
+        If (CIDPhone.Text = "") Then Exit Sub
+        If (AppTextBox.Text = Trim("Xpress")) Then
+            ' The values are joined into the query unescaped, so an "&" or "=" in them changes the
+            ' parameters.
+            uf1 = "https://lx.leadmastercrm.com/lm_sp.asp?u=" + LMUser.Text + "&p=" _
+            + LMPass.Text + "&w=" + LMWGroup.Text + "&phone=" + CIDPhone.Text
+            System.Diagnostics.Process.Start(uf1)
+        ElseIf (AppTextBox.Text = Trim("XpressTAS")) Then
+            PopUrlClick.Visible = False
+            Do
+                t2 = Mid(CIDNameLab.Text, 1, 10)
+            Loop Until Len(t2 >= 10)
+            PopUrlClick.Visible = True
+            CIDPhone.Text = t2
+            ul = "https://lx.leadmastercrm.com/lm_sp.asp?u=" + LMUser.Text + "&p=" _
+            + LMPass.Text + "&w=" + LMWGroup.Text + "&phone=" + CIDPhone.Text
+            uf1 = ul
+            System.Diagnostics.Process.Start(uf1)
+        ElseIf (AppTextBox.Text = Trim("solve360")) Then
+            ' The solve360 URL splices LMPass after the first three digits. Phone "5551234567"
+            ' with LMPass "X" gives ".../phonenumber/555X1234567".
+            s1 = "https://secure.solve360.com/phonenumber/" & Mid(CIDPhone.Text, 1, 3) & Trim(LMPass.Text) & Mid(CIDPhone.Text, 4, 8)
+            System.Diagnostics.Process.Start(s1)
+        ElseIf (AppTextBox.Text = Trim("less")) Then
+            t2 = Mid(CIDPhone.Text, 1, 3)
+            t3 = Mid(CIDPhone.Text, 4, 3)
+            l3 = Mid(CIDPhone.Text, 7, 4)
+            ' A 10-digit "5551234567" becomes "555-123-4567". Shorter numbers leave short or empty
+            ' groups, as in "555-12-".
+            l1 = t2 + "-" + t3 + "-" + l3
+            uf1 = "https://www.lessannoyingcrm.com/app/Browse?Search=" + l1
+            System.Diagnostics.Process.Start(uf1)
+        Else
+            Exit Sub
+        End If
+
+    End Sub
+
+    Private Sub CallTranClick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CallTranClick.Click
+        Dim temp1, temp2, temp5 As String
+        Dim temp4 As Integer
+        Dim i, temp1Asc, temp2Len As Integer
+        Dim bRetCode As Boolean, line As Integer
+
+
+        If (EditTransferPhoneNo.Text = "") Then Exit Sub
+
+        ' A transfer always dials out on the second line, index 1.
+        ListLines.SelectedIndex = 1
+        line = 1
+        temp5 = EditTransferPhoneNo.Text
+        'for each number the user enters strip all char not 0 -9)
+        temp2 = temp5
+        temp4 = Len(temp2)
+        temp1 = ""
+        temp5 = ""
+        ' Keeps only ASCII 0-9, as in "(555) 123-4567" to "5551234567". An entry with no digits
+        ' dials an empty string.
+        For i = 1 To temp4 ' loop until end of string
+            temp1 = Mid(temp2, i, 1)
+            temp1Asc = Val(Asc(temp1))
+            ' check the digits 0 - 9
+            If (temp1Asc < 48 Or temp1Asc > 57) Then
+                temp1 = "" ' not a number so delete
+            End If
+            temp5 = temp5 + temp1
+        Next i
+        temp5 = temp5
+        ' Combo index 0 is passed as -1, so each combo's first entry is offset by one from the
+        ' device numbering.
+        bRetCode = VaxSIPUserAgentOCX.DialCall(line, temp5, (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
+        If (bRetCode = False) Then
+            ErrorMessages()
+        Else
+            AddToStatusLog("Line-" & Str(line + 1) & ": Dialing.")
+            ListLines.Items.Item(line) = "Line-" & Trim(Str(line + 1)) & " : CONNECTING"
+
+        End If
+        ' The hang-up button is shown even when the dial failed.
+        BtnHangUp.Visible = True
+        ' Which log slot gets a number depends on the line labels at this moment. Any other label
+        ' combination leaves both slots unchanged.
+        If (cidLine1.Text = "Line-1 : FREE") And (cidLine2.Text = "Line-2 : FREE") Then
+            cidLogNum1.Text = EditPhoneNo.Text
+        End If
+        If (cidLine1.Text = "Line-1 : BUSY") And (cidLine2.Text = "Line-2 : FREE") Then
+            cidLogNum2.Text = EditTransferPhoneNo.Text
+        End If
+
+    End Sub
+
+
+    Private Sub CloseTranPan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseTranPan.Click
+        ' The panel is hidden by moving it past the form's width, 270 or 532. TransferPush brings
+        ' it back to 8,145.
+        TransferPanel.Left = 800
+        CIDNameLab.Text = ""
+        callName.Text = ""
+        Button6.PerformClick()
+    End Sub
+
+    Private Sub TransferPush_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TransferPush.Click
+
+        On Error Resume Next
+        Dim l1 As String
+        ' Trial accounts are those whose customer number starts with "CA". The MouseMove handler
+        ' upper-cases it, so a typed "ca" also matches.
+        If (Mid(cusNumber.Text, 1, 2) = "CA") Then
+            MessageBox.Show("This is off in Trial Mode.", "Help")
+        End If
+        If (Mid(cusNumber.Text, 1, 2) = "CA") Then
+            Return
+        End If
+        TransferPanel.Left = 8
+        TransferPanel.Top = 145
+
+        l1 = "C:\powerdialer\bin\transfernum.ini"
+        ' This reads back the last number saved by ComboBox1_SelectedIndexChanged_1.
+        EditTransferPhoneNo.Text = ReadINI("System", "Transfernum", l1)
+
+    End Sub
+
+    Private Sub ComboBox1_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+
+        Dim s As String
+        EditTransferPhoneNo.Text = ComboBox1.Text
+        s = "C:\powerdialer\bin\transfernum.ini"
+        WriteINI("System", "Transfernum", EditTransferPhoneNo.Text, s)
+
+    End Sub
+
+    Private Sub BtnConsultTransfer_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConsultTransfer.Click
+
+        Dim bRetcode As Boolean
+
+
+        ' return error message if transferring call to self
+        If (ComboConsultLineA.SelectedIndex = ComboConsultLineB.SelectedIndex) Then
+            MessageBox.Show("Please select two different lines.", "Help")
+            Exit Sub
+        End If
+        ' else make the transfer
+        bRetcode = VaxSIPUserAgentOCX.JoinTwoLine(ComboConsultLineA.SelectedIndex, ComboConsultLineB.SelectedIndex)
+        If (bRetcode = False) Then
+            ErrorMessages()
+        Else
+            ' set current line to first line
+            ListLines.SelectedIndex = 0
+            ' exit Transfer dialog
+            TransferPanel.Left = 800
+        End If
+
+    End Sub
+
+    Private Sub BtnTransferCall_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnTransferCall.Click
+
+        Dim s As String
+        Dim temp3 As String
+        Dim encLine As Integer
+        Dim i As Integer
+        Dim l As Integer
+        Dim bRetcode As Boolean
+
+        If (EditTransferPhoneNo.Text = "") Then Exit Sub
+        i = 1
+        ' A 10-character entry is taken whole, even with a space in it. Any other length is cut at
+        ' the first space, as in "1234 Sales" to "1234". With no space within 50 characters, the
+        ' sub exits and nothing is transferred, so "12345" alone does nothing.
+        l = Len(EditTransferPhoneNo.Text)
+        If (l = 10) Then i = 11
+        If (l <> 10) Then
+            Do
+                s = Mid(EditTransferPhoneNo.Text, i, 1)
+
+                If (s = " ") Then
+                    Exit Do
+                End If
+                i = i + 1
+                If (i > 50) Then
+                    Exit Sub
+                End If
+
+            Loop
+        End If
+
+        ' A leading space makes this empty, and an empty target is passed to TransferCallEx.
+        temp3 = Mid(EditTransferPhoneNo.Text, 1, i - 1)
+        i = 1
+        encLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(encLine, temp3)
+        If (bRetcode = False) Then
+            ErrorMessages()
+        End If
+        TransferPanel.Left = 800
+
+    End Sub
+
+    Private Sub PamRecStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PamRecStart.Click
+        Me.Width = 270
+        LisPanel.Visible = True
+
+    End Sub
+
+    Private Sub Pam1Click_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pam1Click.Click
+
+        Dim encLine As Integer
+        Dim bRetcode As Boolean
+
+        encLine = ListLines.SelectedIndex
+        ' Pam1 to Pam5 transfer the current call to the same prefixes that PamLisClick to
+        ' PamLisClick4 dial (*55, *56, *57, *58, *54). Keep each pair in step.
+        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(encLine, "*55" + Trim(EditAccountUserName.Text))
+        If (bRetcode = False) Then
+            ErrorMessages()
+        End If
+        EditPhoneNo.Text = ""
+
+    End Sub
+
+    Private Sub PamLisClick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PamLisClick.Click
+        Dim encLine As Integer
+        Dim bRetcode As Boolean
+
+        cidLogNum1.Text = ""
+        ' cidLogNum1 is cleared before the hang-up runs, and "LIS" is set after it, so that
+        ' handler sees the previous flag value.
+        BtnHangUp.PerformClick()
+        lisCallTxT.Text = "LIS"
+        BtnHangUp.Visible = True
+
+        encLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.DialCall(encLine, "*55" + Trim(EditAccountUserName.Text), (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
+        If (bRetcode = False) Then
+            ErrorMessages()
+        Else
+        End If
+
+    End Sub
+
+    Private Sub showLis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles showLis.Click
+        LisPanel.Visible = False
+    End Sub
+
+    Private Sub phoneListShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles phoneListShow.Click
+        contactsFrm.Show()
+    End Sub
+
+    Private Sub loadFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles loadFolder.Click
+        FolderBrowserDialog1.Description = "Use the tree below to select a target folder:"
+        FolderBrowserDialog1.ShowDialog()
+
+        Try
+            filePathTxt.Text = FolderBrowserDialog1.SelectedPath
+
+
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+
+    End Sub
+
+    Private Sub recordClick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles recordClick.Click
+        CheckStartRecording.Checked = True
+    End Sub
+
+    Private Sub PlayFolderClick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlayFolderClick.Click
+        ' The trailing backslash makes explorer open the folder itself.
+        System.Diagnostics.Process.Start("explorer.exe", Trim(filePathTxt.Text) + "\")
+        Me.Width = 270
+    End Sub
+
+    Private Sub filePathTxt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles filePathTxt.TextChanged
+        ' Assigning Text here raises TextChanged again, and the new value stops the repeat. Only
+        ' "" and a single space are replaced.
+        If (filePathTxt.Text = "") Then
+            filePathTxt.Text = "c:\powerdialer\messages"
+        End If
+        If (filePathTxt.Text = " ") Then
+            filePathTxt.Text = "c:\powerdialer\messages"
+        End If
+    End Sub
+
+    Private Sub messagePush_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles messagePush.Click
+        SettingsPanel.Visible = False
+        LogPanel.Left = 266
+        Me.Width = 532
+        MoreSettings.Left = 276
+        ListBox1.Visible = True
+        ListBox1.Items.Clear()
+
+        Dim info As New DirectoryInfo("c:\powerdialer\pammessages")
+        ' GetFiles throws if the pammessages folder is missing, and nothing catches it here.
+        Dim fileInfo As FileInfo() = info.GetFiles()
+        Dim file As FileInfo
+
+        For Each file In fileInfo
+            ListBox1.Items.Add(file)
+
+        Next file
+    End Sub
+
+    Private Sub ListBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        EditPlayFileName.Text = "c:\powerdialer\pammessages\" + ListBox1.Text
+    End Sub
+
+    Private Sub ListBox1_Click1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.Click
+        ' ListBox1.Text is joined straight onto the folder path, so it must be a bare file name.
+        EditPlayFileName.Text = "c:\powerdialer\pammessages\" + ListBox1.Text
+    End Sub
+
+    Private Sub RecordAllCalls_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RecordAllCalls.Click
+        SaveIniData()
+    End Sub
+
+    Private Sub PamLisClick1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PamLisClick1.Click
+        Dim encLine As Integer
+        Dim bRetcode As Boolean
+
+        cidLogNum1.Text = ""
+        BtnHangUp.PerformClick()
+        lisCallTxT.Text = "LIS"
+        BtnHangUp.Visible = True
+
+        encLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.DialCall(encLine, "*56" + Trim(EditAccountUserName.Text), (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
+        If (bRetcode = False) Then
+            ErrorMessages()
+        Else
+        End If
+
+    End Sub
+
+    Private Sub PamLisClick2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PamLisClick2.Click
+        Dim encLine As Integer
+        Dim bRetcode As Boolean
+
+        cidLogNum1.Text = ""
+        BtnHangUp.PerformClick()
+        lisCallTxT.Text = "LIS"
+        BtnHangUp.Visible = True
+
+        encLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.DialCall(encLine, "*57" + Trim(EditAccountUserName.Text), (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
+        If (bRetcode = False) Then
+            ErrorMessages()
+        Else
+        End If
+
+    End Sub
+
+    Private Sub PamLisClick3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PamLisClick3.Click
+        Dim encLine As Integer
+        Dim bRetcode As Boolean
+
+        cidLogNum1.Text = ""
+        BtnHangUp.PerformClick()
+        lisCallTxT.Text = "LIS"
+        BtnHangUp.Visible = True
+
+        encLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.DialCall(encLine, "*58" + Trim(EditAccountUserName.Text), (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
+        If (bRetcode = False) Then
+            ErrorMessages()
+        Else
+        End If
+
+    End Sub
+
+    Private Sub PamLisClick4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PamLisClick4.Click
+        Dim encLine As Integer
+        Dim bRetcode As Boolean
+
+        cidLogNum1.Text = ""
+        BtnHangUp.PerformClick()
+        lisCallTxT.Text = "LIS"
+        BtnHangUp.Visible = True
+
+        encLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.DialCall(encLine, "*54" + Trim(EditAccountUserName.Text), (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
+        If (bRetcode = False) Then
+            ErrorMessages()
+        Else
+        End If
+
+    End Sub
+
+    Private Sub Pam2Click_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pam2Click.Click
+
+        Dim encLine As Integer
+        Dim bRetcode As Boolean
+
+        encLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(encLine, "*56" + Trim(EditAccountUserName.Text))
+        If (bRetcode = False) Then
+            ErrorMessages()
+        End If
+        EditPhoneNo.Text = ""
+
+    End Sub
+
+    Private Sub Pam3Click_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pam3Click.Click
+
+        Dim encLine As Integer
+        Dim bRetcode As Boolean
+
+        encLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(encLine, "*57" + Trim(EditAccountUserName.Text))
+        If (bRetcode = False) Then
+            ErrorMessages()
+        End If
+        EditPhoneNo.Text = ""
+
+    End Sub
+
+    Private Sub Pam4Click_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pam4Click.Click
+
+        Dim encLine As Integer
+        Dim bRetcode As Boolean
+
+        encLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(encLine, "*58" + Trim(EditAccountUserName.Text))
+        If (bRetcode = False) Then
+            ErrorMessages()
+        End If
+        EditPhoneNo.Text = ""
+
+    End Sub
+
+    Private Sub Pam5Click_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pam5Click.Click
+
+        Dim encLine As Integer
+        Dim bRetcode As Boolean
+
+        encLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(encLine, "*54" + Trim(EditAccountUserName.Text))
+        If (bRetcode = False) Then
+            ErrorMessages()
+        End If
+        EditPhoneNo.Text = ""
+
+    End Sub
+
+    Private Sub BadRegLabel_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BadRegLabel.DoubleClick
+        BadRegLabel.Visible = False
+        CallerIDChange.Enabled = True
+    End Sub
+
+
+    Private Sub missedCallLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles missedCallLabel.Click
+        missedCallLabel.Visible = False
+        Me.Width = 532
+        MoreSettings.Left = 550
+        ListBox1.Visible = False
+        CallLogOut.PerformClick()
+    End Sub
+
+    Private Sub HangupLine2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HangupLine2.Click
+        Dim encLine As Integer
+        Dim bRetcode As Boolean
+
+        ListLines.SelectedIndex = 1
+        encLine = ListLines.SelectedIndex
+
+        ' The log line is written even when Disconnect fails. encLine is always 1 here, so the
+        ' number comes from cidLogNum2 and the mode is "2".
+        bRetcode = VaxSIPUserAgentOCX.Disconnect(encLine)
+        If (bRetcode = False) Then
+            ErrorMessages()
+        End If
+        StopDialTone()
+
+        ' log the incoming call
+
+        ' open calllog file for append
+        Dim temp4, temp7, sOutstr, callFileName As String
+        Dim logMode As String
+        Dim fs1 As StreamWriter
+
+
+        Dim DateAndTime As Date
+        DateAndTime = Date.Now
+        Dim aTime, aDate, temp2 As String
+
+        temp2 = "hh:mm tt"
+        temp4 = "MM/dd/yy"
+        aTime = DateAndTime.ToString(temp2)
+        aDate = DateAndTime.ToString(temp4)
+
+        temp7 = "NO CID"
+        If (encLine = 0) Then
+            temp7 = cidLogNum1.Text
+        End If
+        If (encLine = 1) Then
+            temp7 = cidLogNum2.Text
+        End If
+
+        If (namee = "") Then namee = "NA"
+
+        logMode = "2"
+        sOutstr = milTxT.Text + "," + temp7 + "," + calllenLab1.Text + "," + Trim(namee) + "," + aDate + "," + aTime + "," + wdir + "," + logMode
+
+        ' open call log
+        callFileName = "C:\powerdialer\logs\" + dateTxT.Text + "calllog.csv"
+        fs1 = New StreamWriter(callFileName, True)
+        fs1.WriteLine(sOutstr)
+        fs1.Close()
+        callFileName = "C:\powerdialer\logs\" + dateTxT.Text + dayTxT.Text + "calllog.csv"
+        fs1 = New StreamWriter(callFileName, True)
+        fs1.WriteLine(sOutstr)
+        fs1.Close()
+        ' end of log incoming call
+
+        ListLines.SelectedIndex = 0
+
+    End Sub
+
+    Private Sub EditPhoneNo_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles EditPhoneNo.KeyDown
+
+        If e.KeyCode = Keys.Enter Then
+            ' Suppressing the key stops Enter from reaching the text box before the dial button is
+            ' clicked.
+            e.SuppressKeyPress = True
+
+            BtnDial.PerformClick()
+
+        End If
+
+    End Sub
+
+    Private Sub HyperCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HyperCmd.Click
+        On Error Resume Next
+        Process.Start("C:\PowerDialer\apps\autohotkey.exe", " C:\PowerDialer\apps\ClickCopy.ahk")
+        Me.Width = 270
+    End Sub
+
+    Private Sub clearLineTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearLineTimer.Tick
+
+        On Error Resume Next
+        ' Line state is read only from these label strings, so the wording must match exactly what
+        ' sets the labels. Combinations not listed here leave each timer as it was.
+        If (cidLine1.Text = "Line-1 : PLAYING") And (cidLine2.Text = "Line-2 : FREE") Then
+            wavTimer.Enabled = True
+
+        End If
+        If (cidLine1.Text = "Line-1 : BUSY") And (cidLine2.Text = "Line-2 : FREE") Then
+            wavTimer.Enabled = False
+
+        End If
+        If (cidLine1.Text = "Line-1 : FREE") And (cidLine2.Text = "Line-2 : FREE") Then
+            wavTimer.Enabled = False
+        End If
+
+
+        If (cidLine1.Text = "Line-1 : BUSY") And (cidLine2.Text = "Line-2 : FREE") Then
+            ' timetick runs while either line is BUSY and stops only when both are FREE. A PLAYING
+            ' label leaves it unchanged.
+            timetick.Enabled = True
+        End If
+
+        If (cidLine1.Text = "Line-1 : BUSY") And (cidLine2.Text = "Line-2 : BUSY") Then
+            timetick.Enabled = True
+        End If
+        If (cidLine1.Text = "Line-1 : FREE") And (cidLine2.Text = "Line-2 : BUSY") Then
+            timetick.Enabled = True
+        End If
+        If (cidLine1.Text = "Line-1 : FREE") And (cidLine2.Text = "Line-2 : FREE") Then
+
+            ' Both length counters go back to "0" only when both lines are FREE.
+            calllenLab.Text = "0"
+        End If
+
+
+        If (cidLine1.Text = "Line-1 : FREE") And (cidLine2.Text = "Line-2 : FREE") Then
+            calllenLab1.Text = "0"
+        End If
+        If (BtnOnline.Text = "Offline") Then
+            Statustxt.Text = "Off Line..."
+        End If
+
+        If (BtnOnline.Text = "Offline") Then
+
+            '  OFF LINE  
+
+        Else
+
+
+            If (cidLine1.Text = "Line-1 : FREE") And (cidLine2.Text = "Line-2 : FREE") Then
+                Statustxt.Text = "Customer # " + cusNumber.Text
+            End If
+
+        End If
+
+
+        If (cidLine1.Text = "Line-1 : FREE") And (cidLine2.Text = "Line-2 : FREE") Then
+
+            timetick.Enabled = False
+        End If
+
+    End Sub
+
+    Private Sub HangUpTran1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HangUpTran1.Click
+        Dim encLine As Integer
+        Dim bRetcode As Boolean
+
+        ListLines.SelectedIndex = 0
+        encLine = ListLines.SelectedIndex
+        ' encLine is always 0 here, so the number comes from cidLogNum1 and the mode is "1". The
+        ' length is still read from calllenLab1.
+        bRetcode = VaxSIPUserAgentOCX.Disconnect(encLine)
+        If (bRetcode = False) Then
+            ErrorMessages()
+        End If
+        ' log the incoming call
+        StopDialTone()
+        ' open calllog file for append
+        Dim temp4, temp7, sOutstr, callFileName As String
+        Dim logMode As String
+        Dim fs1 As StreamWriter
+
+
+        Dim DateAndTime As Date
+        DateAndTime = Date.Now
+        Dim aTime, aDate, temp2 As String
+
+        temp2 = "hh:mm tt"
+        temp4 = "MM/dd/yy"
+        aTime = DateAndTime.ToString(temp2)
+        aDate = DateAndTime.ToString(temp4)
+
+        temp7 = "NO CID"
+        If (encLine = 0) Then
+            temp7 = cidLogNum1.Text
+        End If
+        If (encLine = 1) Then
+            temp7 = cidLogNum2.Text
+        End If
+
+        If (namee = "") Then namee = "NA"
+
+        logMode = "1"
+        sOutstr = milTxT.Text + "," + temp7 + "," + calllenLab1.Text + "," + Trim(namee) + "," + aDate + "," + aTime + "," + wdir + "," + logMode
+
+        ' open call log
+        callFileName = "C:\powerdialer\logs\" + dateTxT.Text + "calllog.csv"
+        fs1 = New StreamWriter(callFileName, True)
+        fs1.WriteLine(sOutstr)
+        fs1.Close()
+        callFileName = "C:\powerdialer\logs\" + dateTxT.Text + dayTxT.Text + "calllog.csv"
+        fs1 = New StreamWriter(callFileName, True)
+        fs1.WriteLine(sOutstr)
+        fs1.Close()
+        ' end of log incoming call
+
+        ListLines.SelectedIndex = 0
+    End Sub
+
+    Private Sub Label8_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label8.DoubleClick
+        cusNumber.Enabled = True
+    End Sub
+
+    Private Sub LMPanel_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LMPanel.MouseMove
+        cusNumber.Text = UCase(cusNumber.Text)
+    End Sub
+
+    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Form1.Show()
+    End Sub
+
+    Private Sub popRecCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles popRecCmd.Click
+
+        On Error Resume Next
+        Dim bRetcode As Boolean
+        Dim encLine As Integer
+
+        If (EditTransferPhoneNo.Text = "") Then Exit Sub
+        ListLines.SelectedIndex = 0
+        encLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.UnHoldLine(encLine)
+        If (bRetcode = False) Then
+            ErrorMessages()
+        End If
+    End Sub
+
+    Private Sub websiteCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles websiteCmd.Click
+
+        Dim ans
+        Dim str2, s2, s3 As String
+
+        ' The clipboard is filled before the question, so it is set even on No. Clipboard.SetText
+        ' throws on an empty string, and this sub has no handler.
+        My.Computer.Clipboard.SetText(macAddressTxT.Text)
+        ans = MsgBox("If you do NOT have a DIY please click No. " & vbCrLf & vbCrLf & "If you have access to your portal click Yes." & vbCrLf & vbCrLf & " Your Password has been copied to the clipboard. [ " & macAddressTxT.Text & " ]", vbYesNo + vbCritical + vbDefaultButton2 + vbQuestion, "      Your Password has been copied to the clipboard.")
+        If ans = vbYes Then
+            ' Characters 3 to 6 follow the two-letter prefix. "AB1234" gives host "pbx1234", or
+            ' "dc1234" when CheckBoxDC is checked.
+            s2 = Mid(cusNumber.Text, 3, 4)
+
+            s3 = "pbx"
+            If (CheckBoxDC.CheckState = CheckState.Checked) Then
+                s3 = "dc"
+            End If
+            str2 = "http://" + s3 + s2 + ".voiceportal.example"
+
+            System.Diagnostics.Process.Start(str2)
+            ' The form closes right after the portal opens.
+            Me.Close()
+        Else
+
+        End If
+
+    End Sub
+
+    Private Sub startRecorder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles startRecorder.Click
+
+        On Error Resume Next
+        Me.Width = 270
+        ' An Indeterminate check state starts neither program.
+        If (AWSCheckBox.CheckState = CheckState.Unchecked) Then
+            System.Diagnostics.Process.Start("C:\powerdialer\apps\CPAM.exe")
+        End If
+        If (AWSCheckBox.CheckState = CheckState.Checked) Then
+            System.Diagnostics.Process.Start("C:\powerdialer\apps\CPAM1.exe")
+        End If
+    End Sub
+
+
+End Class

@@ -1,0 +1,65 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents AnswerTimer As System.Windows.Forms.Timer
+    Public WithEvents CallTranClick As System.Windows.Forms.Button
+    Public WithEvents CloseTranPan As System.Windows.Forms.Button
+    Public WithEvents PamRecStart As System.Windows.Forms.Button
+    Public WithEvents Pam1Click As System.Windows.Forms.Button
+    Public WithEvents PamLisClick As System.Windows.Forms.Button
+    Public WithEvents showLis As System.Windows.Forms.Button
+    Friend WithEvents phoneListShow As System.Windows.Forms.Button
+    Friend WithEvents LogPanel As System.Windows.Forms.Panel
+    Public WithEvents Label8 As System.Windows.Forms.Label
+    Public WithEvents cusNumber As System.Windows.Forms.TextBox
+    Friend WithEvents loadFolder As System.Windows.Forms.Button
+    Public WithEvents filePathTxt As System.Windows.Forms.TextBox
+    Public WithEvents recordClick As System.Windows.Forms.Button
+    Friend WithEvents SaveSettings2 As System.Windows.Forms.Button
+    Public WithEvents PlayFolderClick As System.Windows.Forms.Button
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Public WithEvents Label17 As System.Windows.Forms.Label
+    Public WithEvents RecordAllCalls As System.Windows.Forms.CheckBox
+    Friend WithEvents messagePush As System.Windows.Forms.Button
+    Friend WithEvents loadBook As System.Windows.Forms.Button
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents dateTxT As System.Windows.Forms.TextBox
+    Friend WithEvents dayTxT As System.Windows.Forms.TextBox
+    Friend WithEvents milTxT As System.Windows.Forms.TextBox
+    Friend WithEvents LMPanel As System.Windows.Forms.Panel
+    Friend WithEvents callt As System.Windows.Forms.TextBox
+    Friend WithEvents log1txt As System.Windows.Forms.TextBox
+    Friend WithEvents log2txt As System.Windows.Forms.TextBox
+    Friend WithEvents loadLogsCmd As System.Windows.Forms.Button
+    Friend WithEvents loadTodayLog As System.Windows.Forms.Button
+    Public WithEvents PamLisClick4 As System.Windows.Forms.Button
+    Public WithEvents PamLisClick3 As System.Windows.Forms.Button
+    Public WithEvents PamLisClick2 As System.Windows.Forms.Button
+    Public WithEvents PamLisClick1 As System.Windows.Forms.Button
+    Public WithEvents Pam2Click As System.Windows.Forms.Button
+    Public WithEvents Pam3Click As System.Windows.Forms.Button
+    Public WithEvents Pam4Click As System.Windows.Forms.Button
+    Public WithEvents Pam5Click As System.Windows.Forms.Button
+    Friend WithEvents LisPanel As System.Windows.Forms.Panel
+    Friend WithEvents BadRegLabel As System.Windows.Forms.Label
+    Public WithEvents multiCallChk As System.Windows.Forms.CheckBox
+    Friend WithEvents missedCallLabel As System.Windows.Forms.Label
+    Friend WithEvents lisCallTxT As System.Windows.Forms.Label
+    Public WithEvents HangupLine2 As System.Windows.Forms.Button
+    Public WithEvents cidLine2 As System.Windows.Forms.TextBox
+    Public WithEvents HyperCmd As System.Windows.Forms.Button
+    Friend WithEvents SettingsPanel As System.Windows.Forms.Panel
+    Friend WithEvents CallStateTxT As System.Windows.Forms.TextBox
+    Public WithEvents cidLine1 As System.Windows.Forms.TextBox
+    Public WithEvents cidLogNum1 As System.Windows.Forms.TextBox
+    Public WithEvents cidLogNum2 As System.Windows.Forms.TextBox
+    Friend WithEvents callt1 As System.Windows.Forms.TextBox
+    Friend WithEvents clearLineTimer As System.Windows.Forms.Timer
+    Friend WithEvents calllenLab1 As System.Windows.Forms.Label
+    Public WithEvents HangUpTran1 As System.Windows.Forms.Button
+    Public WithEvents macAddressTxT As System.Windows.Forms.TextBox
+    Public WithEvents CIDNameLab As System.Windows.Forms.Label
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+
+End Class

@@ -1,0 +1,539 @@
+Imports AxVAXSIPUSERAGENTOCXLib
+Imports System
+Imports AxVAXSIPUSERAGENTOCXLib._IVaxSIPUserAgentOCXEvents_ListenIncomingCallEventEventHandler
+Imports AxVAXSIPUSERAGENTOCXLib._IVaxSIPUserAgentOCXEvents_StatusEventEventHandler
+Imports AxVAXSIPUSERAGENTOCXLib._IVaxSIPUserAgentOCXEvents_CallEstablishedEventEventHandler
+Imports AxVAXSIPUSERAGENTOCXLib._IVaxSIPUserAgentOCXEvents_CallTerminatedEventEventHandler
+Imports AxVAXSIPUSERAGENTOCXLib._IVaxSIPUserAgentOCXEvents_AudioPlayFinishedEventEventHandler
+
+Partial Public Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Private Sub editTranfer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles editTranfer.Click
+        Err.Clear()
+        On Error Resume Next
+        Process.Start("C:\windows\notepad.exe", " C:\PowerDialer\bin\transfer.txt")
+    End Sub
+    Private Sub clearNumber_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearNumber.Click
+        EditPhoneNo.Text = ""
+
+    End Sub
+
+    Private Sub clearNumber1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearNumber1.Click
+        EditPhoneNo.Text = ""
+
+    End Sub
+    Private Sub helpCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles helpCmd.Click
+
+        Me.Width = 270
+        helpfrm.Show()
+    End Sub
+    Private Sub CustomCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomCmd.Click
+        recordnamefrm.Show()
+
+    End Sub
+    Private Sub ClickCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClickCheck.Click
+        My.Computer.Clipboard.Clear()
+
+    End Sub
+
+    Private Sub ClickCheck_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ClickCheck.MouseMove
+        My.Computer.Clipboard.Clear()
+    End Sub
+    Private Sub clearNumber1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles clearNumber1.MouseMove
+        My.Computer.Clipboard.Clear()
+    End Sub
+    Private Sub wavTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles wavTimer.Tick
+        Err.Clear()
+        On Error Resume Next
+        Dim a As Integer
+        a = 0
+
+        WavLabel.Text = VaxSIPUserAgentOCX.PlayWavePosition(a)
+
+    End Sub
+    Private Sub soundCard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles soundCard.Click
+        Err.Clear()
+        On Error Resume Next
+        Me.Width = 270
+
+        ' Opens the Windows Sound control panel. Window style 2 starts it minimized with focus.
+        Call Shell("rundll32.exe shell32.dll,Control_RunDLL mmsys.cpl,,0", 2)
+    End Sub
+    ''' <summary>
+    ''' Stores the redial delay in seconds, which LMtimer reads back through progCombo.
+    ''' </summary>
+    Private Sub progCombo_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles progCombo.SelectedValueChanged
+        Err.Clear()
+        On Error Resume Next
+        Dim ini As String
+        ini = "c:\powerdialer\bin\clickdialer.ini"
+        WriteINI("System", "progdelay", progCombo.Text, ini)
+
+    End Sub
+    ''' <summary>
+    ''' One-shot: hangs up, waits, then redials the same number. A blank or "0" delay becomes 1
+    ''' second; "3" gives 3000 ms. The wait runs on the UI thread, so the form takes no input until
+    ''' it ends.
+    ''' </summary>
+    Private Sub LMtimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LMtimer.Tick
+        Err.Clear()
+        On Error Resume Next
+        LMtimer.Enabled = False
+        BtnHangUp.PerformClick()
+        Dim a As Integer
+        If progCombo.Text = "" Then progCombo.Text = 1
+        If progCombo.Text = "0" Then progCombo.Text = 1
+        a = Val(progCombo.Text) * 1000
+        Threading.Thread.Sleep(a)
+        If Len(EditPhoneNo.Text) >= 10 Then BtnDial.PerformClick()
+        If Len(EditPhoneNo.Text) >= 10 Then
+            My.Computer.Clipboard.Clear()
+        End If
+
+
+    End Sub
+
+    Private Sub cidMulti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cidMulti.Click
+        cidForm.Show()
+    End Sub
+    ''' <summary>
+    ''' Checked gives port "57" plus the current seconds, e.g. 42 seconds gives "5742", within 5700
+    ''' to 5759. Unchecked gives the fixed "5560".
+    ''' </summary>
+    Private Sub CheckBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.Click
+        Dim a As String
+        Dim b = DateTime.Now
+        Dim format = "ss"
+        a = b.ToString(format)
+
+        Select Case CheckBox1.CheckState
+            Case CheckState.Checked
+                portLabel.Text = "57" & a
+
+            Case CheckState.Unchecked
+                portLabel.Text = "5560"
+
+        End Select
+
+        SaveIniData()
+    End Sub
+
+
+    Private Sub CheckBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.Click
+        Select Case CheckBox2.CheckState
+            Case CheckState.Checked
+                Button7.Visible = True
+            Case CheckState.Unchecked
+                Button7.Visible = False
+        End Select
+        SaveIniData()
+
+    End Sub
+    ''' <summary>
+    ''' One-shot: hides the status label after each message.
+    ''' </summary>
+    Private Sub clearstat_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearstat.Tick
+
+        clearstat.Enabled = False
+        statlb.Text = ""
+        statlb.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Assigning statlb.Text inside its own TextChanged re-enters this handler whenever the value
+    ''' changes, as the Trim and the Forbidden mapping can. Any "Disconnected" text hangs up the
+    ''' call, and clearstat then hides the label.
+    ''' </summary>
+    Private Sub statlb_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles statlb.TextChanged
+        statlb.Text = Trim(statlb.Text)
+        If statlb.Text = "Line- 1: Response: Forbidden" Then statlb.Text = "Disconnected"
+
+        If statlb.Text = "Disconnected" Then
+            BtnHangUp.PerformClick()
+        End If
+        statlb.Visible = True
+        clearstat.Enabled = True
+        If BadRegLabel.Visible = True Then Statustxt.Visible = False
+
+    End Sub
+    ''' <summary>
+    ''' Polls the click-to-call hand-off file. If the file is missing, the open fails and s1 stays
+    ''' Nothing, which compares equal to "" below, so the tick ends without action.
+    ''' </summary>
+    Private Sub clickcalltimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clickcalltimer.Tick
+        Err.Clear()
+        On Error Resume Next
+        Dim j As Integer
+        Dim s1 As String
+        Dim s As String
+        Dim num As Integer
+        Dim Num1 As Integer
+        Dim s3 As String
+        Dim s2 As String
+
+
+        Dim myreader4 As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader("C:\powerdialer\clicktocall\callnumber.txt")
+        Dim line2 As String
+        line2 = myreader4.ReadLine()
+        s1 = line2
+        myreader4.Close()
+        ' The file is deleted as soon as its first line is read, so each command or number is
+        ' acted on once. Any further lines in the file are dropped.
+        Kill("C:\powerdialer\clicktocall\callnumber.txt")
+        If s1 = "" Then Exit Sub
+        If s1 = "#HANGUP" Then
+            BtnHangUp.PerformClick()
+            Exit Sub
+        End If
+        If s1 = "#PAM1" Then
+            Pam1Click.PerformClick()
+            Exit Sub
+        End If
+        If s1 = "#PAM2" Then
+            Pam2Click.PerformClick()
+            Exit Sub
+        End If
+        If s1 = "#PAM3" Then
+            Pam3Click.PerformClick()
+            Exit Sub
+        End If
+        If s1 = "#PAM4" Then
+            Pam4Click.PerformClick()
+            Exit Sub
+        End If
+        If s1 = "#PAM5" Then
+            Pam5Click.PerformClick()
+            Exit Sub
+        End If
+
+
+        ' Blank length limit defaults to 15. Length is measured on the raw line, punctuation
+        ' included. For example, "(555) 123-4567" is 14 characters and passes.
+        If byteTxT.Text = "" Then byteTxT.Text = 15
+        If Len(s1) > Val(byteTxT.Text) Then Exit Sub
+
+
+        s3 = s1
+        Num1 = Len(s3)
+        s = ""
+        s2 = ""
+        ' Keeps only characters with codes 48 to 57 (the digits 0 to 9). For example, "(555)
+        ' 123-4567" becomes "5551234567".
+        For j = 1 To Num1
+            s = Mid(s3, j, 1)
+            num = Val(Asc(s))
+            If num < 48 Or num > 57 Then s = ""
+            s2 = s2 + s
+        Next j
+        Dim s4 As String
+        s4 = s2
+
+
+        ' A leading 1 is dropped and the next 10 digits are kept, so "15551234567" becomes
+        ' "5551234567". Without a leading 1, every digit is kept.
+        If Mid(s4, 1, 1) = "1" Then s2 = Mid(s4, 2, 10)
+        EditPhoneNo.Text = s2
+        PhoneNumTxT.Text = s2
+
+        ' Dials only when at least 10 digits remain. Shorter input is still shown in both boxes.
+        If Len(EditPhoneNo.Text) >= 10 Then BtnDial.PerformClick()
+        If Len(EditPhoneNo.Text) >= 10 Then
+            s1 = ""
+        End If
+    End Sub
+
+    Private Sub telCheck_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles telCheck.CheckedChanged
+        SaveIniData()
+    End Sub
+
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        Err.Clear()
+        On Error Resume Next
+        Process.Start("C:\PowerDialer\apps\notify.exe")
+        Me.Width = 270
+
+    End Sub
+
+    Private Sub CheckBoxDC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxDC.Click
+        SaveIniData()
+
+    End Sub
+
+
+    Private Sub ClockTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClockTimer.Tick
+        ' hh is the 12-hour clock, paired with the tt AM/PM marker.
+        ClockLabel.Text = Format(Now, "dddd MMMM dd yyyy hh:mm tt")
+
+    End Sub
+
+    Private Sub callName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles callName.TextChanged
+        namee = callName.Text
+    End Sub
+
+    Private Sub FirstStart_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstStart.Tick
+        FirstStart.Enabled = False
+        Err.Clear()
+        On Error Resume Next
+        Me.Width = 270
+        clearNumber1.SendToBack()
+        clearNumber.SendToBack()
+
+
+        ' Codec and echo boxes are set before LoadIniData runs, so any value that method assigns
+        ' to them takes precedence.
+        CheckEchoCancel.Checked = True
+
+        CheckGSM610.Checked = True
+
+        CheckiLBC.Checked = True
+
+        CheckG711A.Checked = True
+
+
+        CheckG711U.Checked = True
+
+        CheckG729.Checked = True
+
+        LabelChatTyping.Text = ""
+        If CheckIni("c:\powerdialer\bin\clickdialer.ini") = True Then LoadIniData()
+
+
+        Dim a, b As String
+
+        Dim timer = DateTime.Now
+        Dim format = "MM"
+        a = timer.ToString(format)
+        dateTxT.Text = a
+        Dim format2 = "dd"
+        b = timer.ToString(format2)
+        dayTxT.Text = b
+        websiteCmd.Visible = False
+
+
+        ''''''''''''''''''''FORCED ID
+        If Mid(cusNumber.Text, 1, 2) = "CZ" Then cusNumber.Enabled = True
+
+        If Mid(cusNumber.Text, 1, 2) = "CZ" Then EditAccountAuthPassword.Text = cusNumber.Text & LTrim(ExtPwTxT.Text)
+
+        If Mid(cusNumber.Text, 1, 2) = "CA" Then EditAccountAuthPassword.Text = cusNumber.Text
+
+        StartUpTimer.Enabled = True
+        ' Polling starts only here. Toggling telCheck later only saves the setting.
+        If telCheck.Checked = True Then clickcalltimer.Enabled = True
+
+        ' Setting Checked from code does not raise CheckBoxDC.Click, so this choice is not saved
+        ' through SaveIniData here.
+        If Mid(cusNumber.Text, 3, 1) = "6" Then CheckBoxDC.Checked = True
+        If Mid(cusNumber.Text, 3, 1) <> "6" Then CheckBoxDC.Checked = False
+
+
+    End Sub
+
+    Private Sub ExtPwTxT_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExtPwTxT.MouseHover
+        Dim MyToolTip As New ToolTip
+        MyToolTip.SetToolTip(Me.ExtPwTxT, "Use the extended customer number if advised to do so.")
+
+    End Sub
+
+    ''' <summary>
+    ''' One-shot: clicks BtnOnline twice, 500 ms apart, on the UI thread. It then disposes cidForm,
+    ''' so the next cidForm reference gets a new default instance.
+    ''' </summary>
+    Private Sub CallerIDChange_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CallerIDChange.Tick
+        CallerIDChange.Enabled = False
+
+        BtnOnline.PerformClick()
+        Threading.Thread.Sleep(500)
+        BtnOnline.PerformClick()
+        cidForm.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' ListIncomingCallIds is index-aligned with ListIncomingCall. The selected row's position
+    ''' picks the call id to reject.
+    ''' </summary>
+    Private Sub rejectCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rejectCmd.Click
+        Dim selIndex As Integer = Me.ListIncomingCall.SelectedIndex
+
+        If selIndex = -1 Then
+            Exit Sub
+        Else
+            Dim CallId As String = Me.ListIncomingCallIds.Items(selIndex)
+
+            Dim result As Boolean = VaxSIPUserAgentOCX.RejectCall(CallId)
+
+            Dim mout, dout, filenamd As String
+            Dim CeeEye As String
+            Dim asco As String
+            If Not (result) Then
+                ErrorMessages()
+            Else
+                StopTone()
+
+                ' Caller number for the log: row 0 uses cidLogNum1, row 1 uses cidLogNum2, and any
+                ' other row logs "NO CID". It is read before RemoveCallIdFromList, because the
+                ' selection is re-checked after that call.
+                asco = "NO CID"
+
+                If ListIncomingCall.SelectedIndex = 0 Then
+                    asco = cidLogNum1.Text
+                End If
+                If ListIncomingCall.SelectedIndex = 1 Then
+                    asco = cidLogNum2.Text
+                End If
+
+                RemoveCallIdFromList(CallId)
+
+                If Me.ListIncomingCall.SelectedIndex = -1 And Me.ListIncomingCall.Items.Count > 0 Then
+                    Me.ListIncomingCall.SelectedIndex = 0
+                End If
+                Statustxt.Text = ""
+                RejectClick.Visible = False
+                PopUrlClick.Visible = False
+                EditPhoneNo.Text = ""
+                Dim timer = DateTime.Now
+                Dim format = "hh:mm tt"
+                Dim format2 = "MM/dd/yy"
+                mout = timer.ToString(format)
+                dout = timer.ToString(format2)
+                Dim calltime As String = "0"
+                If cidLine1.Text = "Line-1 : FREE" And cidLine2.Text = "Line-2 : FREE" Then calltime = calllenLab.Text
+                If cidLine1.Text = "Line-1 : BUSY" And cidLine2.Text = "Line-2 : FREE" Then calltime = calllenLab1.Text
+
+                wdir = "I"
+                callt1.Text = "M"
+                If namee = "" Then namee = "NA"
+                i = "1"
+
+                ' CSV field order: milTxT, caller number, calllenLab, name, MM/dd/yy date, hh:mm
+                ' tt time, direction "I", and "1". The fields are joined by commas without
+                ' quoting.
+                CeeEye = milTxT.Text & "," & asco & "," & calllenLab.Text & "," & Trim(namee) & "," & dout & "," & mout & "," & wdir & "," & i
+
+                ' The same row is appended to the monthly file (e.g. "03calllog.csv") and then to
+                ' the daily file (e.g. "0305calllog.csv"). dateTxT and dayTxT are set once in
+                ' FirstStart, so both names use the startup date, not the reject date.
+                filenamd = ("C:\powerdialer\logs\" & dateTxT.Text & "calllog.csv")
+                Dim objWriter As New System.IO.StreamWriter(filenamd, True) ' True to append to file
+                objWriter.WriteLine(CeeEye)
+                objWriter.Close()
+                filenamd = ("C:\powerdialer\logs\" & dateTxT.Text & dayTxT.Text & "calllog.csv")
+                Dim objWriterd As New System.IO.StreamWriter(filenamd, True) ' True to append to file
+                objWriterd.WriteLine(CeeEye)
+                objWriterd.Close()
+                callt1.Text = ""
+                CallStateTxT.Text = ""
+                CIDNameLab.Text = ""
+                callName.Text = ""
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Copies the first line of caller.txt to the clipboard. An empty or missing file makes SetText
+    ''' fail silently, and the clipboard stays cleared.
+    ''' </summary>
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        Err.Clear()
+        On Error Resume Next
+        My.Computer.Clipboard.Clear()
+        Dim myReader3 As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader("c:\powerdialer\bin\caller.txt")
+        Dim line As String
+        line = myReader3.ReadLine()
+        My.Computer.Clipboard.SetText(line)
+        myReader3.Close()
+    End Sub
+
+    Private Sub AWSCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AWSCheckBox.CheckedChanged
+
+        SaveIniData()
+    End Sub
+
+    ''' <summary>
+    ''' Passes the number to smstext.exe through an INI-format file, as key CELL in section System.
+    ''' </summary>
+    Private Sub TextCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextCmd.Click
+        Err.Clear()
+        On Error Resume Next
+        Dim value, ini As String
+        value = EditPhoneNo.Text
+        ini = "C:\Powerdialer\bin\textLead.txt"
+        On Error Resume Next
+        WriteINI("System", "CELL", value, ini)
+        Process.Start("C:\PowerDialer\apps\smstext.exe")
+
+
+    End Sub
+
+End Class
+
+
+Module Module2
+
+
+    Public Declare Function WritePrivateProfileString Lib "kernel32" _
+    Alias "WritePrivateProfileStringA" _
+    (ByVal lpApplicationname As String, _
+    ByVal lpKeyname As String, _
+    ByVal lpString As String, _
+    ByVal lpFileName As String) As Integer
+
+    Public Declare Auto Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileString" ( _
+     ByVal lpAppName As String, _
+     ByVal lpKeyName As String, _
+     ByVal lpDefault As String, _
+     ByVal lpReturnedString As System.Text.StringBuilder, _
+     ByVal nSize As Integer, _
+     ByVal lpFileName As String) As Integer
+
+
+    ''' <summary>
+    ''' Index 0 is contactsFrm.TextBox1 through index 11, TextBox12, taken from the contactsFrm
+    ''' default instance.
+    ''' </summary>
+    Public mytext2() As TextBox = {contactsFrm.TextBox1, contactsFrm.TextBox2, contactsFrm.TextBox3, contactsFrm.TextBox4, contactsFrm.TextBox5, contactsFrm.TextBox6, contactsFrm.TextBox7, contactsFrm.TextBox8, contactsFrm.TextBox9, contactsFrm.TextBox10, contactsFrm.TextBox11, contactsFrm.TextBox12}
+    ''' <summary>
+    ''' The value is at most 1023 characters because of the 1024-character buffer; longer values are
+    ''' truncated. A missing key, section or file returns the "" default. The return type is
+    ''' implicitly Object.
+    ''' </summary>
+    Public Function ReadINI(ByVal iSection As String, ByVal iKeyName As String, ByVal iFileName As String)
+        Try
+            Dim Ret As Integer, StrTemp As New System.Text.StringBuilder(1024)
+
+            Ret = GetPrivateProfileString(iSection, iKeyName, "", StrTemp, StrTemp.Capacity, iFileName)
+            ReadINI = StrTemp.ToString
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            ReadINI = Nothing
+        End Try
+    End Function
+
+    Public Sub WriteINI(ByVal iSection As String, ByVal iKeyName As String, ByVal iNewString As String, ByVal iFileName As String)
+        Try
+            Dim lngResult As String
+
+            ' WritePrivateProfileString reports failure by returning zero rather than by throwing.
+            ' The Catch only sees errors raised by the call itself.
+            lngResult = WritePrivateProfileString(iSection, iKeyName, iNewString, iFileName)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Checks only that the file exists, not its contents.
+    ''' </summary>
+    Public Function CheckIni(ByVal iFileName As String) As Boolean
+
+
+        If My.Computer.FileSystem.FileExists(iFileName) Then
+            Return True
+        Else
+            Return False
+        End If
+
+
+
+    End Function
+End Module

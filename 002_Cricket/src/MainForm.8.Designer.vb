@@ -1,0 +1,51 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents popRecCmd As System.Windows.Forms.Button
+    Friend WithEvents websiteCmd As System.Windows.Forms.Button
+    Public WithEvents startRecorder As System.Windows.Forms.Button
+    Public WithEvents editTranfer As System.Windows.Forms.Button
+    Public WithEvents clearNumber As System.Windows.Forms.Button
+    Public WithEvents clearNumber1 As System.Windows.Forms.Button
+    Public WithEvents Label4 As System.Windows.Forms.Label
+    Public WithEvents byteTxT As System.Windows.Forms.TextBox
+    Public WithEvents helpCmd As System.Windows.Forms.Button
+    Public WithEvents CustomCmd As System.Windows.Forms.Button
+    Public WithEvents recordNameTxT As System.Windows.Forms.TextBox
+    Public WithEvents EditSaveFileName1 As System.Windows.Forms.TextBox
+    Public WithEvents WavLabel As System.Windows.Forms.Label
+    Friend WithEvents wavTimer As System.Windows.Forms.Timer
+    Public WithEvents soundCard As System.Windows.Forms.Button
+    Public WithEvents Ring2CheckBox As System.Windows.Forms.CheckBox
+    Public WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents progCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents LMtimer As System.Windows.Forms.Timer
+    Friend WithEvents cidMulti As System.Windows.Forms.Button
+    Public WithEvents portLabel As System.Windows.Forms.Label
+    Public WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Public WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents clearstat As System.Windows.Forms.Timer
+    Friend WithEvents statlb As System.Windows.Forms.Label
+    Friend WithEvents clickcalltimer As System.Windows.Forms.Timer
+    Public WithEvents telCheck As System.Windows.Forms.CheckBox
+    Public WithEvents Button8 As System.Windows.Forms.Button
+    Public WithEvents CheckBoxDC As System.Windows.Forms.CheckBox
+    Public WithEvents AppTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents HidePanel As System.Windows.Forms.Panel
+    Public WithEvents ClockLabel As System.Windows.Forms.Label
+    Friend WithEvents ClockTimer As System.Windows.Forms.Timer
+    Public WithEvents callName As System.Windows.Forms.TextBox
+    Friend WithEvents FirstStart As System.Windows.Forms.Timer
+    Public WithEvents ExtPwTxT As System.Windows.Forms.TextBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents CallerIDChange As System.Windows.Forms.Timer
+    Public WithEvents rejectCmd As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents AWSCheckBox As System.Windows.Forms.CheckBox
+    Public WithEvents Label21 As System.Windows.Forms.Label
+    Public WithEvents TextCmd As System.Windows.Forms.Button
+    Friend WithEvents mediaLB As System.Windows.Forms.Label
+    Friend WithEvents lisLb As System.Windows.Forms.Label
+    Friend WithEvents pamLb As System.Windows.Forms.Label
+    Public WithEvents internationalChk As System.Windows.Forms.CheckBox
+End Class
