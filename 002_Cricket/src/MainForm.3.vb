@@ -253,7 +253,7 @@ jumpo:
     Private Sub VaxSIPUserAgentOCX_OnSuccessToReRegister(ByVal sender As Object, ByVal e As System.EventArgs) Handles VaxSIPUserAgentOCX.OnSuccessToReRegister
     End Sub
 
-    Private Sub VaxSIPUserAgentOCX_OnTryingToUnRegister(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub VaxSIPUserAgentOCX_OnTryingToUnRegister(ByVal sender As Object, ByVal e As System.EventArgs) Handles VaxSIPUserAgentOCX.OnTryingToUnRegister
         AddToStatusLog("Trying to Unregister.")
     End Sub
 
@@ -261,7 +261,7 @@ jumpo:
         AddToStatusLog("Unregistered successfully.")
     End Sub
 
-    Private Sub VaxSIPUserAgentOCX_OnFailToUnRegister(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub VaxSIPUserAgentOCX_OnFailToUnRegister(ByVal sender As Object, ByVal e As System.EventArgs) Handles VaxSIPUserAgentOCX.OnFailToUnRegister
         AddToStatusLog("Fail to unregister.")
     End Sub
 

@@ -435,7 +435,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub CheckPlayDialTone_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckPlayDialTone_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckPlayDialTone.CheckedChanged
         ' Stops the tone before the flag changes, so a tone started while enabled does not keep
         ' playing after disabling.
         If m_bPlayDialTone = True Then

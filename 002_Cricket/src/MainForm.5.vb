@@ -887,7 +887,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click, BtnAccept.Click
 
         On Error Resume Next
         Dim iSelectedIndex As Integer

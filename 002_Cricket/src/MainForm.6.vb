@@ -3,7 +3,7 @@ Imports System.IO
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub RejectClick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RejectClick.Click
+    Private Sub RejectClick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RejectClick.Click, BtnReject.Click
         Dim CallId As String, i As Integer, logMode As String
         Dim temp2, temp5, temp6, temp7 As String
         Dim sOutstr, callFileName As String

@@ -1,10 +1,5 @@
 Imports AxVAXSIPUSERAGENTOCXLib
 Imports System
-Imports AxVAXSIPUSERAGENTOCXLib._IVaxSIPUserAgentOCXEvents_ListenIncomingCallEventEventHandler
-Imports AxVAXSIPUSERAGENTOCXLib._IVaxSIPUserAgentOCXEvents_StatusEventEventHandler
-Imports AxVAXSIPUSERAGENTOCXLib._IVaxSIPUserAgentOCXEvents_CallEstablishedEventEventHandler
-Imports AxVAXSIPUSERAGENTOCXLib._IVaxSIPUserAgentOCXEvents_CallTerminatedEventEventHandler
-Imports AxVAXSIPUSERAGENTOCXLib._IVaxSIPUserAgentOCXEvents_AudioPlayFinishedEventEventHandler
 
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
@@ -469,71 +464,10 @@ Partial Public Class MainForm
 End Class
 
 
-Module Module2
-
-
-    Public Declare Function WritePrivateProfileString Lib "kernel32" _
-    Alias "WritePrivateProfileStringA" _
-    (ByVal lpApplicationname As String, _
-    ByVal lpKeyname As String, _
-    ByVal lpString As String, _
-    ByVal lpFileName As String) As Integer
-
-    Public Declare Auto Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileString" ( _
-     ByVal lpAppName As String, _
-     ByVal lpKeyName As String, _
-     ByVal lpDefault As String, _
-     ByVal lpReturnedString As System.Text.StringBuilder, _
-     ByVal nSize As Integer, _
-     ByVal lpFileName As String) As Integer
-
-
+Partial Module Module2
     ''' <summary>
     ''' Index 0 is contactsFrm.TextBox1 through index 11, TextBox12, taken from the contactsFrm
     ''' default instance.
     ''' </summary>
     Public mytext2() As TextBox = {contactsFrm.TextBox1, contactsFrm.TextBox2, contactsFrm.TextBox3, contactsFrm.TextBox4, contactsFrm.TextBox5, contactsFrm.TextBox6, contactsFrm.TextBox7, contactsFrm.TextBox8, contactsFrm.TextBox9, contactsFrm.TextBox10, contactsFrm.TextBox11, contactsFrm.TextBox12}
-    ''' <summary>
-    ''' The value is at most 1023 characters because of the 1024-character buffer; longer values are
-    ''' truncated. A missing key, section or file returns the "" default. The return type is
-    ''' implicitly Object.
-    ''' </summary>
-    Public Function ReadINI(ByVal iSection As String, ByVal iKeyName As String, ByVal iFileName As String)
-        Try
-            Dim Ret As Integer, StrTemp As New System.Text.StringBuilder(1024)
-
-            Ret = GetPrivateProfileString(iSection, iKeyName, "", StrTemp, StrTemp.Capacity, iFileName)
-            ReadINI = StrTemp.ToString
-        Catch ex As Exception
-            MsgBox(ex.Message)
-            ReadINI = Nothing
-        End Try
-    End Function
-
-    Public Sub WriteINI(ByVal iSection As String, ByVal iKeyName As String, ByVal iNewString As String, ByVal iFileName As String)
-        Try
-            Dim lngResult As String
-
-            ' WritePrivateProfileString reports failure by returning zero rather than by throwing.
-            ' The Catch only sees errors raised by the call itself.
-            lngResult = WritePrivateProfileString(iSection, iKeyName, iNewString, iFileName)
-        Catch ex As Exception
-            MsgBox(ex.Message)
-        End Try
-    End Sub
-    ''' <summary>
-    ''' Checks only that the file exists, not its contents.
-    ''' </summary>
-    Public Function CheckIni(ByVal iFileName As String) As Boolean
-
-
-        If My.Computer.FileSystem.FileExists(iFileName) Then
-            Return True
-        Else
-            Return False
-        End If
-
-
-
-    End Function
 End Module

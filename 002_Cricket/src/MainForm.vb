@@ -10,6 +10,13 @@ Partial Public Class MainForm
     ''' </summary>
     Private components As System.ComponentModel.IContainer
 
+    Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(Disposing)
+    End Sub
+
     ''' <summary>
     ''' This value needs Integer because it is above the Short maximum of 32767. The Short flags
     ''' below widen when combined with Or. For example, SND_FILENAME Or SND_ASYNC Or SND_LOOP =
@@ -38,9 +45,10 @@ Partial Public Class MainForm
     ''' so a path with characters outside the system code page may not be found. hModule is only
     ''' read for resource sounds, so pass 0 when playing a file. Passing Nothing as the name stops
     ''' the sound now playing, and any new call also cuts off the previous sound. It returns False
-    ''' when the sound could not be played.
+    ''' when the sound could not be played. The name goes as a plain ANSI pointer, so that Nothing
+    ''' arrives as a null name under Mono too, whose Declare string marshalling fails on Nothing.
     ''' </summary>
-    Private Declare Function PlaySound Lib "winmm.dll" Alias "PlaySoundA" (ByVal lpszName As String, ByVal hModule As Int32, ByVal dwFlags As Int32) As Boolean
+    Private Declare Function PlaySound Lib "winmm.dll" Alias "PlaySoundA" (<MarshalAs(UnmanagedType.LPStr)> ByVal lpszName As String, ByVal hModule As Int32, ByVal dwFlags As Int32) As Boolean
 
 
     'Members declaration

@@ -1,0 +1,5 @@
+Module Program
+    Sub Main()
+        Application.Run(smsMain)
+    End Sub
+End Module

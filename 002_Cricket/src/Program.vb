@@ -1,0 +1,5 @@
+Module Program
+    Sub Main()
+        Application.Run(MainForm)
+    End Sub
+End Module

@@ -1,0 +1,2 @@
+Public Class helpfrm
+End Class
