@@ -85,7 +85,7 @@ Module UI
         Return Application.OpenForms.OfType(Of T).Any(Function(f) f.Visible)
     End Function
 
-    Function Text(ByVal path As String) As String
+    Function FileText(ByVal path As String) As String
         Return If(File.Exists(path), File.ReadAllText(path), "")
     End Function
 
@@ -113,10 +113,7 @@ Module Dialer
     ''' and writes the files given as name, text.
     ''' </summary>
     Sub Reset(ByVal ParamArray files() As String)
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If TypeOf f Is Cricket.contactsFrm Then f.Hide() Else f.Close()
-        Next
-        WaitFor(Function() Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible), "the windows to close")
+        CloseAll()
         For Each folder In Directory.GetDirectories("C:/powerdialer")
             For Each name In Directory.GetFiles(folder)
                 If Not File.GetAttributes(name).HasFlag(FileAttributes.ReparsePoint) Then File.Delete(name)
@@ -130,6 +127,20 @@ Module Dialer
         Clipboard.Clear()
     End Sub
 
+    ''' <summary>Closes the programs' windows, as a user would; the phone list only hides.</summary>
+    Sub CloseAll()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Close()
+        Next
+        WaitFor(Function() Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible), "the windows to close")
+    End Sub
+
+    ''' <summary>Closes the dialer and starts it again on the same files.</summary>
+    Function Restart() As Cricket.MainForm
+        CloseAll()
+        Return Start()
+    End Function
+
     ''' <summary>Shows MainForm and waits until its start-up timers have run.</summary>
     Function Start() As Cricket.MainForm
         Dim f = Cricket.My.MyProject.Forms.MainForm
@@ -140,7 +151,11 @@ Module Dialer
 
     ''' <summary>Starts with the account saved (and more settings lines) and waits until both lines are free.</summary>
     Function StartOnline(ByVal ParamArray moreSettings() As String) As Cricket.MainForm
-        Reset("bin/clickdialer.ini", Account & String.Join(vbLf, moreSettings) & vbLf)
+        Return StartWith(Account & String.Join(vbLf, moreSettings) & vbLf)
+    End Function
+
+    Function StartWith(ByVal settings As String) As Cricket.MainForm
+        Reset("bin/clickdialer.ini", settings)
         Dim f = Start()
         WaitFor(Function() f.cidLine1.Text = "Line-1 : FREE" AndAlso f.cidLine2.Text = "Line-2 : FREE" AndAlso Logged(f, "Success to register."), "the lines")
         Return f
@@ -169,8 +184,8 @@ Module Dialer
 
     ''' <summary>The rows of the month's call log and of the day's.</summary>
     Function Rows(ByVal f As Cricket.MainForm) As String()()
-        Dim month = Text("C:/powerdialer/logs/" & f.dateTxT.Text & "calllog.csv")
-        Assert.Equal(month, Text("C:/powerdialer/logs/" & f.dateTxT.Text & f.dayTxT.Text & "calllog.csv"))
+        Dim month = FileText("C:/powerdialer/logs/" & f.dateTxT.Text & "calllog.csv")
+        Assert.Equal(month, FileText("C:/powerdialer/logs/" & f.dateTxT.Text & f.dayTxT.Text & "calllog.csv"))
         Return month.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(r) r.Split(","c)).ToArray()
     End Function
 

@@ -1,14 +1,13 @@
 Public Class CallLogsFrm
 
     ''' <summary>
-    ''' Each time the window comes up, MainForm reloads this month's call log and its rows are
-    ''' listed. A row is id, number, length, name, date, time, direction (I, O or M) and line mode.
+    ''' Each time the window opens, MainForm reloads this month's call log and its rows are listed.
+    ''' A row is id, number, length, name, date, time, direction (I, O or M) and line mode.
     ''' </summary>
-    Private Sub CallLogsFrm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub CallLogsFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim sRow As String
         Dim sFields() As String
         MainForm.loadLogsCmd.PerformClick()
-        LogList.Items.Clear()
         For Each sRow In MainForm.log1txt.Lines
             sFields = Split(sRow, ",")
             If UBound(sFields) >= 6 Then

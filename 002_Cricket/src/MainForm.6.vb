@@ -401,7 +401,7 @@ Partial Public Class MainForm
         Dim file As FileInfo
 
         For Each file In fileInfo
-            ListBox1.Items.Add(file)
+            ListBox1.Items.Add(file.Name)
 
         Next file
     End Sub

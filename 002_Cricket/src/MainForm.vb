@@ -70,7 +70,7 @@ Partial Public Class MainForm
     Private m_arrayListenLeftSpk() As Boolean
     Private m_arrayListenRightSpk() As Boolean
     Private namee As String
-    Private calleridring As String
+    Private calleridring As String = ""
     Private wdir As String
     Private i As String
     Private wpam As Integer
