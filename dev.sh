@@ -45,12 +45,14 @@ test)
     run=$(mktemp -d)
     make_tree "$run"
     set +e
-    DEV_RUN_FOLDER=$run mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe \
+    DEV_RUN_FOLDER=$run mono --debug ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe \
         "$top/tests/bin/Debug/net48/Tests.dll" -noshadow -parallel none "$@" | tee "$run/results.txt"
-    status=$?
     total=$(sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\).*/\1 \2 \3/p' "$run/results.txt" | tail -1)
     set -- $total
-    echo "$(( ${1:-0} - ${2:-0} - ${3:-0} )) passed, $(( ${2:-1} + ${3:-0} )) failed"
+    failed=$(( ${2:-1} + ${3:-0} ))
+    echo "$(( ${1:-0} - ${2:-0} - ${3:-0} )) passed, $failed failed"
+    [ "$failed" -eq 0 ]
+    status=$?
     rm -rf "$run"
     exit $status
     ;;

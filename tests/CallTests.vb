@@ -67,7 +67,7 @@ Public Class CallTests
     Sub ClickToCallDialsHangsUpAndShowsShortNumbers()
         UI.Run(Sub()
                    Dim f = StartOnline()
-                   f.telCheck.Checked = True
+                   Click(f.telCheck)
                    Assert.Equal("1", Ini("bin\clickdialer.ini", "usetel"))
                    f = Restart()
                    Assert.True(f.clickcalltimer.Enabled)

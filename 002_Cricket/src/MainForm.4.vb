@@ -693,7 +693,7 @@ Partial Public Class MainForm
         telCheck.CheckState = ReadINI("System", "usetel", szIniFile)
         CheckBoxDC.CheckState = ReadINI("System", "dcserver", szIniFile)
         CheckBox1.CheckState = ReadINI("System", "randomport", szIniFile)
-        portLabel.Text = ReadINI("System", "portnuumber", szIniFile)
+        portLabel.Text = ReadINI("System", "portnumber", szIniFile)
 
         If portLabel.Text = "" Then
             portLabel.Text = "5560"

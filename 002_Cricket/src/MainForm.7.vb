@@ -238,7 +238,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub telCheck_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles telCheck.CheckedChanged
+    Private Sub telCheck_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles telCheck.Click
         SaveIniData()
     End Sub
 
@@ -440,7 +440,7 @@ Partial Public Class MainForm
         myReader3.Close()
     End Sub
 
-    Private Sub AWSCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AWSCheckBox.CheckedChanged
+    Private Sub AWSCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AWSCheckBox.Click
 
         SaveIniData()
     End Sub

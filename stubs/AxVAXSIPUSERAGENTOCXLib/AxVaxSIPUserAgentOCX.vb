@@ -698,11 +698,6 @@ Public Class AxVaxSIPUserAgentOCX
         Return True
     End Function
 
-    ''' <summary>The caller gives up before the call is answered.</summary>
-    Public Sub RemoteCancel(ByVal CallId As String)
-        If m_Ringing.Remove(CallId) Then Post(Sub() RaiseEvent OnIncomingCallRingingStop(Me, New _DVaxSIPUserAgentOCXEvents_OnIncomingCallRingingStopEvent With {.callId = CallId}))
-    End Sub
-
     Public Sub RemoteHangUp(ByVal LineNo As Integer)
         If IsLineBusy(LineNo) Then EndCall(LineNo)
     End Sub
