@@ -81,6 +81,37 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Sub RemoteResponsesAreLoggedAndForbiddenHangsUp()
+        UI.Run(Sub()
+                   Dim f = StartOnline()
+                   Dim a = Agent(f)
+                   Connect(f, "5551234567")
+                   Assert.True(Logged(f, "Line- 1: Response: Ringing"))
+                   a.RemoteResponse(0, 183, "Session Progress")
+                   WaitFor(Function() Logged(f, "Line- 1: Response: Session Progress"), "the provisional response")
+                   Assert.True(a.IsLineBusy(0))
+                   a.RemoteResponse(0, 486, "Busy Here")
+                   WaitFor(Function() Logged(f, "Line- 1: Fail to connect."), "the failure")
+                   Assert.True(Logged(f, "Line- 1: Response: Busy Here"))
+                   Assert.False(a.IsLineBusy(0))
+
+                   For Each response In {"302 Moved", "503 Unavailable", "603 Decline"}
+                       f.BtnDial.PerformClick()
+                       a.RemoteResponse(0, Val(response), response.Substring(4))
+                       WaitFor(Function() f.ListStatusLog.Items.Cast(Of String).Any(Function(l) l.EndsWith("Response: " & response.Substring(4))), response)
+                       Assert.False(a.IsLineBusy(0))
+                   Next
+
+                   Dim labels As New List(Of String)
+                   AddHandler f.statlb.TextChanged, Sub() labels.Add(f.statlb.Text)
+                   f.BtnDial.PerformClick()
+                   a.RemoteResponse(0, 403, "Forbidden")
+                   WaitFor(Function() labels.Contains("Disconnected"), "the hang-up")
+                   WaitFor(Function() f.ListLines.Items(0) = "Line-1 : FREE", "the free line")
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub SavingKeepsTheFilesOtherLines()
         UI.Run(Sub()
                    Reset("bin/clickdialer.ini", "; settings" & vbLf & Account & "[Data]" & vbLf & "adminaccess=1" & vbLf)
