@@ -148,11 +148,16 @@ Public Class AxVaxSIPUserAgentOCX
         Return l
     End Function
 
-    ''' <summary>Ends the call on a line: recording and playing stop, and OnDisconnectCall follows.</summary>
-    Private Sub EndCall(ByVal LineNo As Integer)
+    ''' <summary>Frees the line of its call: recording and playing stop.</summary>
+    Private Sub FreeLine(ByVal LineNo As Integer)
         Dim l As LineState = m_Lines(LineNo)
         If l.Recording Then StopRecording(LineNo)
         l.Busy = False : l.Hold = False : l.Playing = False : l.Number = ""
+    End Sub
+
+    ''' <summary>Ends the call on a line; OnDisconnectCall follows.</summary>
+    Private Sub EndCall(ByVal LineNo As Integer)
+        FreeLine(LineNo)
         Post(Sub() RaiseEvent OnDisconnectCall(Me, New _DVaxSIPUserAgentOCXEvents_OnDisconnectCallEvent With {.lineNo = LineNo}))
     End Sub
 #End Region
@@ -718,8 +723,7 @@ Public Class AxVaxSIPUserAgentOCX
                 Post(Sub() RaiseEvent OnGeneralFailureResponse(Me, New _DVaxSIPUserAgentOCXEvents_OnGeneralFailureResponseEvent With {.lineNo = LineNo, .statusCode = StatusCode, .reasonPhrase = ReasonPhrase}))
         End Select
         If StatusCode >= 300 AndAlso m_Lines(LineNo).Busy Then
-            Dim l As LineState = m_Lines(LineNo)
-            l.Busy = False : l.Hold = False : l.Playing = False : l.Recording = False : l.Number = ""
+            FreeLine(LineNo)
             Post(Sub() RaiseEvent OnFailToConnect(Me, New _DVaxSIPUserAgentOCXEvents_OnFailToConnectEvent With {.lineNo = LineNo}))
         End If
     End Sub
