@@ -23,6 +23,11 @@ Public Class CallTests
                    Assert.Equal({"5551234567", "NA", "O", "1"}, {row(1), row(3), row(6), row(7)})
                    Assert.Equal(8, row.Length)
                    Assert.Equal("hangup", Ini("clicktocall\hangup.txt", "command"))
+                   UI.Pump(300)
+                   Assert.Single(Rows(f))
+                   Connect(f, "5553334444")
+                   f.BtnHangUp.PerformClick()
+                   Assert.Equal("5553334444", Rows(f).Last()(1))
                    WaitFor(Function() f.ListLines.Items(0) = "Line-1 : FREE", "the free line")
                End Sub)
     End Sub
@@ -139,8 +144,8 @@ Public Class CallTests
         UI.Run(Sub()
                    Dim f = StartOnline("recordall=1")
                    Assert.True(f.RecordAllCalls.Checked)
-                   File.WriteAllText("C:/powerdialer/bin/lastnumbercalled.txt", "5551234567")
-                   f.RedialClick.PerformClick()
+                   f.EditPhoneNo.Text = "5551234567"
+                   f.BtnDial.PerformClick()
                    WaitFor(Function() Agent(f).IsRecording(0), "the recording")
                    Assert.Equal("Stop Recording Call", f.CheckStartRecording.Text)
                    UI.Pump(1000)

@@ -13,6 +13,10 @@ Public Class IncomingTests
                    Assert.True(f.RejectClick.Visible)
                    Assert.True(f.PopUrlClick.Visible)
                    Assert.Equal("ring.wav", Playing())
+                   Agent(f).RemoteCancelCall("call-1")
+                   WaitFor(Function() f.ListIncomingCallIds.Items.Count = 0, "the caller giving up")
+                   Assert.Empty(f.ListIncomingCall.Items)
+                   Assert.Null(Playing())
                End Sub)
     End Sub
 

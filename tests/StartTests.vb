@@ -102,11 +102,10 @@ Public Class StartTests
                        Assert.False(a.IsLineBusy(0))
                    Next
 
-                   Dim labels As New List(Of String)
-                   AddHandler f.statlb.TextChanged, Sub() labels.Add(f.statlb.Text)
                    f.BtnDial.PerformClick()
                    a.RemoteResponse(0, 403, "Forbidden")
-                   WaitFor(Function() labels.Contains("Disconnected"), "the hang-up")
+                   WaitFor(Function() Logged(f, "Line- 1: Hung up."), "the hang-up")
+                   Assert.False(f.BtnHangUp.Visible)
                    WaitFor(Function() f.ListLines.Items(0) = "Line-1 : FREE", "the free line")
                End Sub)
     End Sub

@@ -79,9 +79,12 @@ Public Class TransferTests
                    WaitFor(Function() f.cidLine2.Text = "Line-2 : BUSY", "the consult call")
                    f.HangupLine2.PerformClick()
                    Assert.False(Agent(f).IsLineBusy(1))
-                   Assert.Equal("2", Rows(f).Last()(7))
+                   UI.Pump(300)
+                   Assert.Equal("2", Assert.Single(Rows(f))(7))
                    f.HangUpTran1.PerformClick()
                    Assert.False(Agent(f).IsLineBusy(0))
+                   UI.Pump(300)
+                   Assert.Equal(2, Rows(f).Length)
                    Assert.Equal({"1", "5551234567"}, {Rows(f).Last()(7), Rows(f).Last()(1)})
                End Sub)
     End Sub
@@ -106,6 +109,12 @@ Public Class TransferTests
                        Assert.Equal(codes(n) & "abcdefgh", Agent(f).RemoteNumber(0))
                        Assert.Equal("LIS", f.lisCallTxT.Text)
                        f.BtnHangUp.PerformClick()
+                   Next
+                   For n = 1 To 4
+                       UI.Pump(300)
+                       listens(n).PerformClick()
+                       Assert.Equal(codes(n) & "abcdefgh", Agent(f).RemoteNumber(0))
+                       Assert.True(f.BtnHangUp.Visible)
                    Next
                End Sub)
     End Sub

@@ -76,10 +76,11 @@ Partial Public Class MainForm
         ' wdir "O" marks the call as outgoing in the call log.
         wdir = "O"
         callt.Text = "O"
-        If (cidLine1.Text = "Line-1 : FREE") And (cidLine2.Text = "Line-2 : FREE") Then
+        PhoneNumTxT.Text = EditPhoneNo.Text
+        If iLine = 0 Then
             cidLogNum1.Text = EditPhoneNo.Text
         End If
-        If (cidLine1.Text = "Line-1 : BUSY") And (cidLine2.Text = "Line-2 : FREE") Then
+        If iLine = 1 Then
             cidLogNum2.Text = EditPhoneNo.Text
         End If
 
@@ -89,9 +90,15 @@ Partial Public Class MainForm
         sw.Close()
     End Sub
 
+    ''' <summary>
+    ''' The agent raises OnDisconnectCall only when the far end hangs up, so our own hang-up runs
+    ''' that handler itself: the row, hangup.txt, the recording and the screen's reset.
+    ''' </summary>
     Private Sub BtnHangUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnHangUp.Click
         If VaxSIPUserAgentOCX.Disconnect(ListLines.SelectedIndex) = False Then
             ErrorMessages()
+        Else
+            VaxSIPUserAgentOCX_OnDisconnectCall(VaxSIPUserAgentOCX, New AxVAXSIPUSERAGENTOCXLib._DVaxSIPUserAgentOCXEvents_OnDisconnectCallEvent(ListLines.SelectedIndex))
         End If
     End Sub
 

@@ -158,7 +158,7 @@ Public Class AxVaxSIPUserAgentOCX
     ''' <summary>Ends the call on a line; OnDisconnectCall follows.</summary>
     Private Sub EndCall(ByVal LineNo As Integer)
         FreeLine(LineNo)
-        Post(Sub() RaiseEvent OnDisconnectCall(Me, New _DVaxSIPUserAgentOCXEvents_OnDisconnectCallEvent With {.lineNo = LineNo}))
+        Post(Sub() RaiseEvent OnDisconnectCall(Me, New _DVaxSIPUserAgentOCXEvents_OnDisconnectCallEvent(LineNo)))
     End Sub
 #End Region
 
@@ -266,10 +266,11 @@ Public Class AxVaxSIPUserAgentOCX
         Return True
     End Function
 
+    ''' <summary>Our own hang-up: the line is freed and no event follows (OnDisconnectCall is the far end's).</summary>
     Public Function Disconnect(ByVal LineNo As Integer) As Boolean
         Dim l As LineState = OpenLineOrRefuse(LineNo)
         If l Is Nothing Then Return False
-        If l.Busy Then EndCall(LineNo)
+        If l.Busy Then FreeLine(LineNo)
         Return True
     End Function
 
@@ -705,6 +706,11 @@ Public Class AxVaxSIPUserAgentOCX
 
     Public Sub RemoteHangUp(ByVal LineNo As Integer)
         If IsLineBusy(LineNo) Then EndCall(LineNo)
+    End Sub
+
+    ''' <summary>The caller gives up a call that is still ringing: OnIncomingCallRingingStop.</summary>
+    Public Sub RemoteCancelCall(ByVal CallId As String)
+        If m_Ringing.Remove(CallId) Then Post(Sub() RaiseEvent OnIncomingCallRingingStop(Me, New _DVaxSIPUserAgentOCXEvents_OnIncomingCallRingingStopEvent With {.callId = CallId}))
     End Sub
 
     ''' <summary>A SIP response from the far end; 300 and above end the call attempt.</summary>

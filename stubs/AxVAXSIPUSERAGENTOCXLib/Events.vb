@@ -63,6 +63,10 @@ End Class
 
 Public Class _DVaxSIPUserAgentOCXEvents_OnDisconnectCallEvent
     Public lineNo As Integer
+
+    Public Sub New(ByVal lineNo As Integer)
+        Me.lineNo = lineNo
+    End Sub
 End Class
 
 Public Class _DVaxSIPUserAgentOCXEvents_OnFailToTransferEvent
