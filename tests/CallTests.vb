@@ -140,7 +140,7 @@ Public Class CallTests
     End Sub
 
     <Fact>
-    Sub RecordAllCallsSavesEachCallAsAWaveFile()
+    Sub RecordAllCallsSavesEachCallAsAWaveFileThatCanBeRenamed()
         UI.Run(Sub()
                    Dim f = StartOnline("recordall=1")
                    Assert.True(f.RecordAllCalls.Checked)
@@ -156,6 +156,13 @@ Public Class CallTests
                    Dim bytes = File.ReadAllBytes(wave)
                    Assert.Equal("RIFF", System.Text.Encoding.ASCII.GetString(bytes, 0, 4))
                    Assert.InRange(BitConverter.ToInt32(bytes, 40), 16000, 16000 * 3)
+
+                   WaitFor(Function() Not f.CheckStartRecording.Checked, "the recording box unchecked")
+                   f.CustomCmd.PerformClick()
+                   Dim namer = Cricket.My.MyProject.Forms.recordnamefrm
+                   namer.nameTxT.Text = "Smith second"
+                   namer.OkCmd.PerformClick()
+                   Assert.Equal({"Smith second.wav"}, Directory.GetFiles("C:/powerdialer/messages").Select(Function(p) Path.GetFileName(p)))
                End Sub)
     End Sub
 

@@ -353,7 +353,7 @@ jumpo:
 
         UpdateListLine(ListLines.SelectedIndex)
 
-        ' Setting Checked here raises CheckedChanged, which builds a new file name and calls
+        ' Setting Checked here raises CheckedChanged, which builds a new file name on a start and calls
         ' StartRecording or StopRecording again for the selected line.
         If VaxSIPUserAgentOCX.IsRecording(ListLines.SelectedIndex) <> CheckStartRecording.Checked Then
             If VaxSIPUserAgentOCX.IsRecording(ListLines.SelectedIndex) Then
@@ -453,21 +453,20 @@ jumpo:
         appendDate = "MMdd HHmm ss"
         Dim NoCid As String
 
-        ' The recording name is number_MMdd HHmm ss.wav, for example "5551234_0315 1402 09.wav".
-        ' It is rebuilt on both check and uncheck.
-        NoCid = fday.ToString(appendDate)
-        recordNameTxT.Text = ""
-
-        ' An empty path falls back to the messages folder before the name is built.
-        If filePathTxt.Text = "" Then
-            filePathTxt.Text = "c:\powerdialer\messages"
-        End If
-        FileLen = Trim(filePathTxt.Text) & "\" & Trim(PhoneNumTxT.Text) & "_" & NoCid & ".wav"
-        Me.recordNameTxT.Text = Trim(PhoneNumTxT.Text) & "_" & NoCid & ".wav"
-        EditSaveFileName.Text = FileLen
-
         m_nLine = ListLines.SelectedIndex
         If CheckStartRecording.Checked Then
+            ' The recording name is number_MMdd HHmm ss.wav, for example "5551234_0315 1402 09.wav".
+            ' It is built when recording starts; on stop it stays, so the save writes the file it names.
+            NoCid = fday.ToString(appendDate)
+            recordNameTxT.Text = ""
+
+            ' An empty path falls back to the messages folder before the name is built.
+            If filePathTxt.Text = "" Then
+                filePathTxt.Text = "c:\powerdialer\messages"
+            End If
+            FileLen = Trim(filePathTxt.Text) & "\" & Trim(PhoneNumTxT.Text) & "_" & NoCid & ".wav"
+            Me.recordNameTxT.Text = Trim(PhoneNumTxT.Text) & "_" & NoCid & ".wav"
+            EditSaveFileName.Text = FileLen
             bRec = VaxSIPUserAgentOCX.StartRecording(m_nLine, 2, True)
             If bRec = False Then
                 ErrorMessages()
