@@ -20,7 +20,7 @@ Public Class SmsTests
     <Fact>
     Sub ShowsTheNumberTheDialersTButtonPassedWithTheMessagesBeside()
         UI.Run(Sub()
-                   Reset("bin/clickdialer.ini", Account, "smsmessages/smsmessages.csv", "1"",""Hi there" & vbLf)
+                   Reset("bin/clickdialer.ini", Account, "smsmessages/smsmessages.csv", "1"",""Hi there" & vbLf & "2"",""Ça va? À bientôt" & vbLf)
                    Dim f = Start()
                    f.EditPhoneNo.Text = "5551234567"
                    f.TextCmd.PerformClick()
@@ -29,7 +29,7 @@ Public Class SmsTests
                    Assert.Equal("5551234567", m.CellTxT.Text)
                    WaitFor(Function() Messages().Left = m.Left - 600 AndAlso Messages().Top = m.Top - 40, "the messages beside")
                    Assert.True(Messages().Left >= 0 AndAlso Messages().Top >= 0)
-                   Assert.Equal({"1|Hi there"}, GridRows())
+                   Assert.Equal({"1|Hi there", "2|Ça va? À bientôt"}, GridRows())
                End Sub)
     End Sub
 
@@ -69,7 +69,7 @@ Public Class SmsTests
                    StartSms()
                    Dim row = Messages().DataGridView1.Rows(0)
                    row.Cells(0).Value = "2"
-                   row.Cells(1).Value = "Call me back"
+                   row.Cells(1).Value = "Call me back, José"
                    UI.Answer = DialogResult.No
                    Messages().Button7.PerformClick()
                    Assert.Equal("1"",""Hi there" & vbLf, File.ReadAllText("C:/powerdialer/smsmessages/smsmessages.csv"))
@@ -77,8 +77,17 @@ Public Class SmsTests
                    UI.Answer = DialogResult.Yes
                    Messages().Button7.PerformClick()
                    Assert.Contains("Message saved.", UI.Boxes)
-                   Assert.Equal("2"",""Call me back" & vbLf, File.ReadAllText("C:/powerdialer/smsmessages/smsmessages.csv"))
-                   Assert.Equal({"2|Call me back"}, GridRows())
+                   Assert.Equal("2"",""Call me back, José" & vbLf, File.ReadAllText("C:/powerdialer/smsmessages/smsmessages.csv"))
+                   Assert.Equal({"2|Call me back, José"}, GridRows())
+
+                   UI.Boxes.Clear()
+                   Messages().DataGridView1.Rows(0).Cells(1).Value = "See you soon"
+                   Using locked As New FileStream("C:/powerdialer/smsmessages/smsmessages.csv", FileMode.Open, FileAccess.Read, FileShare.None)
+                       Messages().Button7.PerformClick()
+                   End Using
+                   Assert.Contains("Message not saved.", UI.Boxes)
+                   Assert.DoesNotContain("Message saved.", UI.Boxes)
+                   Assert.Equal({"2|See you soon"}, GridRows())
 
                    Dim window = Messages()
                    window.Button1.PerformClick()

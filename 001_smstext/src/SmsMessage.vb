@@ -26,12 +26,17 @@ Public Class SmsMessage
             Case vbYes
         End Select
 
-        ' Opens without append, so the file is replaced by the current grid rows.
+        ' Opens without append, so the file is replaced by the current grid rows. When it can't be
+        ' written, the grid keeps the edits.
         Using sw As New System.IO.StreamWriter("C:\Powerdialer\smsmessages\smsmessages.csv")
             For Each r In rows
                 sw.WriteLine(String.Join(Ddelimeter, r))
             Next
         End Using
+        If Err.Number <> 0 Then
+            MsgBox("Message not saved.")
+            Exit Sub
+        End If
 
         MsgBox("Message saved.")
 
@@ -44,7 +49,7 @@ Public Class SmsMessage
         If File.Exists(MyFile) Then
 
 
-            Dim smss As StreamReader = New StreamReader(MyFile, System.Text.Encoding.ASCII)
+            Dim smss As StreamReader = New StreamReader(MyFile, System.Text.Encoding.UTF8)
             Do While smss.Peek <> -1
                 mystreaming = smss.ReadLine
                 Dim results() As String = Split(mystreaming, Delim)
@@ -67,7 +72,7 @@ Public Class SmsMessage
         Dim MyFile As String = filename
         If File.Exists(MyFile) Then
 
-            Dim smss As StreamReader = New StreamReader(MyFile, System.Text.Encoding.ASCII)
+            Dim smss As StreamReader = New StreamReader(MyFile, System.Text.Encoding.UTF8)
             Do While smss.Peek <> -1
                 mystreaming = smss.ReadLine
                 Dim results() As String = Split(mystreaming, Delim)
@@ -120,6 +125,6 @@ Public Class SmsMessage
     End Sub
 
     Private Sub Button1_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.MouseEnter
-        Me.Hide()
+        Me.Dispose()
     End Sub
 End Class
