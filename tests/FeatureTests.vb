@@ -70,6 +70,8 @@ Public Class FeatureTests
 
                    Agent(f).RemoteChatMessage("bob", "<b>hi</b>")
                    WaitFor(Function() f.ListChatMsg.Items.Contains("bob: hi"), "the received message")
+                   Agent(f).RemoteChatMessage("bob", "5 > 3")
+                   WaitFor(Function() f.ListChatMsg.Items.Contains("bob: 5 > 3"), "the message with a >")
                    Agent(f).RemoteChatTyping("bob", True)
                    WaitFor(Function() f.LabelChatTyping.Text = "bob is typing message", "the typing")
                    Agent(f).RemoteChatTyping("bob", False)

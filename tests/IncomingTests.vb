@@ -17,6 +17,11 @@ Public Class IncomingTests
                    WaitFor(Function() f.ListIncomingCallIds.Items.Count = 0, "the caller giving up")
                    Assert.Empty(f.ListIncomingCall.Items)
                    Assert.Null(Playing())
+
+                   Ring(f, "call-2", "5559998888", "")
+                   Assert.Equal({"CLI: 5559998888"}, f.ListIncomingCall.Items.Cast(Of String))
+                   Assert.Equal({"5559998888", "5559998888", "5559998888", "5559998888"}, {f.EditPhoneNo.Text, f.CIDPhone.Text, f.PhoneNumTxT.Text, f.cidLogNum1.Text})
+                   Assert.Equal("5559998888", FileText("C:/powerdialer/bin/caller.txt").Trim())
                End Sub)
     End Sub
 

@@ -66,6 +66,10 @@ Public Class StartTests
                    f.BtnOnline.PerformClick()
                    WaitFor(Function() UI.Boxes.Contains("Total number of lines must be greater than 0."), "the message")
                    Assert.Equal("Offline", f.BtnOnline.Text)
+                   f.EditTotalLine.Text = "1"
+                   f.BtnOnline.PerformClick()
+                   Assert.Equal("Online", f.BtnOnline.Text)
+                   Assert.Equal({"Line-1 : FREE"}, f.ListLines.Items.Cast(Of String))
                End Sub)
     End Sub
 

@@ -116,6 +116,12 @@ Public Class TransferTests
                        Assert.Equal(codes(n) & "abcdefgh", Agent(f).RemoteNumber(0))
                        Assert.True(f.BtnHangUp.Visible)
                    Next
+                   f.EditPhoneNo.Text = "5559998888"
+                   f.BtnDial.PerformClick()
+                   WaitFor(Function() f.ListLines.Items(1) = "Line-2 : HOLD", "the call on line 2")
+                   Agent(f).RemoteHangUp(1)
+                   WaitFor(Function() Logged(f, "Line- 2: Hung up."), "the hang-up")
+                   Assert.Equal("5559998888", Rows(f).Last()(1))
                End Sub)
     End Sub
 

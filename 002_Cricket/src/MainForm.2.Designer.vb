@@ -474,7 +474,7 @@ Partial Class MainForm
         Me.Label6.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Label6.Size = New System.Drawing.Size(78, 17)
         Me.Label6.TabIndex = 88
-        Me.Label6.Text = "Audio In:"
+        Me.Label6.Text = "Audio Out:"
         '
         'Label5
         '
@@ -487,7 +487,7 @@ Partial Class MainForm
         Me.Label5.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Label5.Size = New System.Drawing.Size(102, 17)
         Me.Label5.TabIndex = 87
-        Me.Label5.Text = "Audio Out:"
+        Me.Label5.Text = "Audio In:"
         '
         'Button2
         '

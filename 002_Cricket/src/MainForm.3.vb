@@ -43,7 +43,7 @@ Partial Public Class MainForm
         If cidLine1.Text = "Line-1 : BUSY" And cidLine2.Text = "Line-2 : FREE" Then
             timelen = calllenLab1.Text
         End If
-        If cidLogNum1.Text = "" Then
+        If phonenumm = "" Then
 
         Else
             ' namee is a form field, so once it is set to "NA" it stays that way for later calls

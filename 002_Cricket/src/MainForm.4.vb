@@ -50,8 +50,7 @@ Partial Public Class MainForm
                     add = Mid(add, 2, 11)
                 End If
 
-                ' Numbers shorter than 10 digits are kept as they are and leave namee and
-                ' calleridring unchanged from the previous call.
+                ' Numbers shorter than 10 digits are kept as they are.
                 If Len(add) < 10 Then
 
                 Else
@@ -60,26 +59,13 @@ Partial Public Class MainForm
                         ' "5551234567".
                         add = Mid(add, 2, 11)
                     End If
-                    namee = CIDNameLab.Text
-
-                    ' StartTone reads calleridring to pick the ring sound from the position of
-                    ' "^".
-                    calleridring = ""
-                    calleridring = namee
                 End If
 
-
-                add = Trim(add)
-                CIDPhone.Text = add
-                EditPhoneNo.Text = add
-                PhoneNumTxT.Text = add
-
-
             Else
-                ' Without a display name, the user name is shown. The phone fields are not
-                ' updated, and add stays "", so the line slots below get an empty number.
+                ' Without a display name, the user name is shown and taken as the number.
                 ListIncomingCall.Items.Add("CLI: " + e.userName)
                 CIDNameLab.Text = e.userName
+                add = e.userName
 
                 If Mid(CIDNameLab.Text, 2, 1) = "#" Then
                     CIDNameLab.Text = Mid(CIDNameLab.Text, 3, 50)
@@ -89,6 +75,16 @@ Partial Public Class MainForm
                     CIDNameLab.Text = Mid(CIDNameLab.Text, 3, 50)
                 End If
             End If
+            namee = CIDNameLab.Text
+
+            ' StartTone reads calleridring to pick the ring sound from the position of "^".
+            calleridring = ""
+            calleridring = namee
+
+            add = Trim(add)
+            CIDPhone.Text = add
+            EditPhoneNo.Text = add
+            PhoneNumTxT.Text = add
         End If
 
 
@@ -575,9 +571,9 @@ Partial Public Class MainForm
 
     Private Sub VaxSIPUserAgentOCX_OnChatRecvMsgText(sender As Object, e As _DVaxSIPUserAgentOCXEvents_OnChatRecvMsgTextEvent) Handles VaxSIPUserAgentOCX.OnChatRecvMsgText
         ' Marked-up messages are reduced to the text between the first ">" and the next "<", e.g.
-        ' "<b>hi</b>" shows "hi".
+        ' "<b>hi</b>" shows "hi". A message without a "<" after its first ">" is shown whole.
         Dim ChatPrefix As Integer = e.msgText.IndexOf(">")
-        If ChatPrefix = -1 Then
+        If ChatPrefix = -1 OrElse e.msgText.IndexOf("<", ChatPrefix) = -1 Then
             ListChatMsg.Items.Add(e.userName + ": " + e.msgText)
         Else
             ChatPrefix += 1

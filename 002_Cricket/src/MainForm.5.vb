@@ -428,8 +428,8 @@ Partial Public Class MainForm
             CheckForwardCall.Checked = False
             EditForwardCallPhoneNo.Text = ""
             ComboConsultLineA.SelectedIndex = 0
-            ' This needs at least two lines. With one line, index 1 is out of range.
-            ComboConsultLineB.SelectedIndex = 1
+            ' Line-2 where there is one, else the only line.
+            ComboConsultLineB.SelectedIndex = Math.Min(1, m_nTotalLine - 1)
             m_bPlayDialTone = CheckPlayDialTone.Checked
             BtnOnline.Text = "Online"
             BtnOnline.BackColor = Color.LightSeaGreen
@@ -919,7 +919,10 @@ Partial Public Class MainForm
 
 
         bResult = VaxSIPUserAgentOCX.AcceptCall(iLine, callId, ComboAudioIn.SelectedIndex - 1, ComboAudioOut.SelectedIndex - 1)
-
+        If bResult = False Then
+            ErrorMessages()
+            Exit Sub
+        End If
 
         StopTone()
 

@@ -796,7 +796,7 @@ Partial Public Class MainForm
         ' The clipboard is filled before the question, so it is set even on No. Clipboard.SetText
         ' throws on an empty string, and this sub has no handler.
         My.Computer.Clipboard.SetText(macAddressTxT.Text)
-        ans = MsgBox("If you do NOT have a DIY please click No. " & vbCrLf & vbCrLf & "If you have access to your portal click Yes." & vbCrLf & vbCrLf & " Your Password has been copied to the clipboard. [ " & macAddressTxT.Text & " ]", vbYesNo + vbCritical + vbDefaultButton2 + vbQuestion, "      Your Password has been copied to the clipboard.")
+        ans = MsgBox("If you do NOT have a DIY please click No. " & vbCrLf & vbCrLf & "If you have access to your portal click Yes." & vbCrLf & vbCrLf & " Your Password has been copied to the clipboard. [ " & macAddressTxT.Text & " ]", vbYesNo + vbDefaultButton2 + vbQuestion, "      Your Password has been copied to the clipboard.")
         If ans = vbYes Then
             ' Characters 3 to 6 follow the two-letter prefix. "AB1234" gives host "pbx1234", or
             ' "dc1234" when CheckBoxDC is checked.

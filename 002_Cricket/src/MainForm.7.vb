@@ -326,7 +326,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub ExtPwTxT_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExtPwTxT.MouseHover
-        Dim MyToolTip As New ToolTip
+        Static MyToolTip As New ToolTip
         MyToolTip.SetToolTip(Me.ExtPwTxT, "Use the extended customer number if advised to do so.")
 
     End Sub
@@ -401,10 +401,10 @@ Partial Public Class MainForm
                 If namee = "" Then namee = "NA"
                 i = "1"
 
-                ' CSV field order: milTxT, caller number, calllenLab, name, MM/dd/yy date, hh:mm
+                ' CSV field order: milTxT, caller number, calltime, name, MM/dd/yy date, hh:mm
                 ' tt time, direction "I", and "1". The fields are joined by commas without
                 ' quoting.
-                CeeEye = milTxT.Text & "," & asco & "," & calllenLab.Text & "," & Trim(namee) & "," & dout & "," & mout & "," & wdir & "," & i
+                CeeEye = milTxT.Text & "," & asco & "," & calltime & "," & Trim(namee) & "," & dout & "," & mout & "," & wdir & "," & i
 
                 ' The same row is appended to the monthly file (e.g. "03calllog.csv") and then to
                 ' the daily file (e.g. "0305calllog.csv"). dateTxT and dayTxT are set once in
