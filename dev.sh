@@ -1,7 +1,7 @@
 #!/bin/sh
 # ./dev.sh test      builds everything and runs all tests (xunit options may follow)
-# ./dev.sh dialer    builds and starts the dialer (002_Cricket) from the run folder run/
-# ./dev.sh smstext   builds and starts smstext (001_smstext) from the same run folder
+# ./dev.sh dialer    builds and starts the dialer (Cricket) from the run folder run/
+# ./dev.sh smstext   builds and starts smstext from the same run folder
 # Where there is no screen (no DISPLAY), each runs under Xvfb.
 set -e
 top=$(cd "$(dirname "$0")" && pwd)
@@ -31,7 +31,7 @@ make_tree() {
 # The .NET build, then the Windows-DLL stand-ins compiled for this machine beside each .exe.
 build() {
     dotnet build "$top/tests/Tests.vbproj" -nologo -v quiet
-    for out in "$top"/002_Cricket/src/bin/Debug/net48 "$top"/001_smstext/src/bin/Debug/net48 "$top"/tests/bin/Debug/net48; do
+    for out in "$top"/Cricket/bin/Debug/net48 "$top"/smstext/bin/Debug/net48 "$top"/tests/bin/Debug/net48; do
         cc -shared -fPIC -o "$out/libkernel32.so" "$top/stubs/native/kernel32.c"
         cc -shared -fPIC -o "$out/libwinmm.so" "$top/stubs/native/winmm.c"
     done
@@ -61,9 +61,9 @@ dialer|smstext)
     make_tree "$top/run"
     cd "$top/run"
     if [ "$1" = dialer ]; then
-        exec mono "$top/002_Cricket/src/bin/Debug/net48/Cricket.exe"
+        exec mono "$top/Cricket/bin/Debug/net48/Cricket.exe"
     fi
-    exec mono "$top/001_smstext/src/bin/Debug/net48/smstext.exe"
+    exec mono "$top/smstext/bin/Debug/net48/smstext.exe"
     ;;
 *)
     sed -n '2,5s/^# //p' "$0"
