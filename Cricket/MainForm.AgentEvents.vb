@@ -46,15 +46,15 @@ Partial Public Class MainForm
         If phonenumm = "" Then
 
         Else
-            ' namee is a form field, so once it is set to "NA" it stays that way for later calls
+            ' callerName is a form field, so once it is set to "NA" it stays that way for later calls
             ' until something else changes it.
-            If namee = "" Then
-                namee = "NA"
+            If callerName = "" Then
+                callerName = "NA"
             End If
-            i = "1"
-            ' The CSV columns are id, number, length, name, date, 12-hour time, wdir and "1". No
+            callLogMode = "1"
+            ' The CSV columns are id, number, length, name, date, 12-hour time, callDirection and "1". No
             ' field is quoted, so a comma in any of them shifts the columns.
-            linename = milTxT.Text & "," & phonenumm & "," & timelen & "," & Trim(namee) & "," & ddCalldate & "," & ddPhoneNumm & "," & wdir & "," & i
+            linename = milTxT.Text & "," & phonenumm & "," & timelen & "," & Trim(callerName) & "," & ddCalldate & "," & ddPhoneNumm & "," & callDirection & "," & callLogMode
 
             strLine = linename
             ' The same row is appended to a daily file and to a date-plus-day file. StreamWriter

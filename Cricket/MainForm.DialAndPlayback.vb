@@ -73,8 +73,8 @@ Partial Public Class MainForm
         ListLines.Items(iLine) = "Line-" & Trim(Str(iLine + 1)) & " : CONNECTING"
         BtnHangUp.Visible = True
 
-        ' wdir "O" marks the call as outgoing in the call log.
-        wdir = "O"
+        ' callDirection "O" marks the call as outgoing in the call log.
+        callDirection = "O"
         callt.Text = "O"
         PhoneNumTxT.Text = EditPhoneNo.Text
         If iLine = 0 Then
@@ -242,8 +242,8 @@ Partial Public Class MainForm
         On Error Resume Next
         Dim nEntry As Integer
         Dim sr As New StreamReader("C:\powerdialer\bin\phonelist.txt")
-        For nEntry = 0 To mytext2.Length - 1
-            mytext2(nEntry).Text = sr.ReadLine()
+        For nEntry = 0 To phoneListBoxes.Length - 1
+            phoneListBoxes(nEntry).Text = sr.ReadLine()
         Next
         sr.Close()
     End Sub

@@ -75,11 +75,11 @@ Partial Public Class MainForm
                     CIDNameLab.Text = Mid(CIDNameLab.Text, 3, 50)
                 End If
             End If
-            namee = CIDNameLab.Text
+            callerName = CIDNameLab.Text
 
-            ' StartTone reads calleridring to pick the ring sound from the position of "^".
-            calleridring = ""
-            calleridring = namee
+            ' StartTone reads ringCallerName to pick the ring sound from the position of "^".
+            ringCallerName = ""
+            ringCallerName = callerName
 
             add = Trim(add)
             CIDPhone.Text = add
@@ -187,30 +187,30 @@ Partial Public Class MainForm
         ' "M" marks the row as missed in both the label and the CSV direction field.
         callt1.Text = "M"
 
-        wdir = "M"
+        callDirection = "M"
 
 
         ' "NA" keeps the name column from being empty.
-        If namee = "" Then
-            namee = "NA"
+        If callerName = "" Then
+            callerName = "NA"
         End If
 
-        i = "2"
+        callLogMode = "2"
 
         ' Row layout: milTxT, number, 0, name, date, time, M, 2. Fields are not quoted, so a comma
         ' inside the name shifts the later columns.
         strTime = milTxT.Text + ","
         strTime = strTime + cidLogNum2.Text
         strTime = strTime + ",0,"
-        strTime = strTime + Trim(namee)
+        strTime = strTime + Trim(callerName)
         strTime = strTime + ","
         strTime = strTime + dater
         strTime = strTime + ","
         strTime = strTime + timee
         strTime = strTime + ","
-        strTime = strTime + wdir
+        strTime = strTime + callDirection
         strTime = strTime + ","
-        strTime = strTime + i
+        strTime = strTime + callLogMode
 
         ' The row is appended to two files, one keyed by dateTxT and one by dateTxT plus dayTxT.
         ' Each file is created on first append, but the logs folder must already exist.
@@ -361,7 +361,7 @@ Partial Public Class MainForm
         Dim strFindStr As String
         Dim intIndex As Integer
 
-        s1 = calleridring
+        s1 = ringCallerName
         strFindStr = "^"
 
         intIndex = s1.IndexOf(strFindStr)
@@ -375,7 +375,7 @@ Partial Public Class MainForm
             End If
 
             If Ring2CheckBox.Checked = True Then
-                PlaySound("ring2.wav", 0, 131083)
+                PlaySound("ring2.wav", 0, SND_FILENAME Or SND_ASYNC Or SND_LOOP Or SND_NODEFAULT)
             End If
 
             If Ring2CheckBox.Checked Then
@@ -386,11 +386,11 @@ Partial Public Class MainForm
             ' plays ring.wav.
             If (intIndex > 1) Then
             Else
-                PlaySound("ring.wav", 0, 131083)
+                PlaySound("ring.wav", 0, SND_FILENAME Or SND_ASYNC Or SND_LOOP Or SND_NODEFAULT)
                 Exit Sub
             End If
 
-            PlaySound("ring3.wav", 0, 131083)
+            PlaySound("ring3.wav", 0, SND_FILENAME Or SND_ASYNC Or SND_LOOP Or SND_NODEFAULT)
             Exit Sub
 
         End If
@@ -399,18 +399,18 @@ Partial Public Class MainForm
 
         Else
             If cidLine1.Text = "Line-1 : BUSY" Then
-                PlaySound("ring2.wav", 0, 131083)
+                PlaySound("ring2.wav", 0, SND_FILENAME Or SND_ASYNC Or SND_LOOP Or SND_NODEFAULT)
             End If
             Exit Sub
         End If
 
         If (intIndex > 1) Then
         Else
-            PlaySound("ring.wav", 0, 131083)
+            PlaySound("ring.wav", 0, SND_FILENAME Or SND_ASYNC Or SND_LOOP Or SND_NODEFAULT)
             Exit Sub
         End If
 
-        PlaySound("ring3.wav", 0, 131083)
+        PlaySound("ring3.wav", 0, SND_FILENAME Or SND_ASYNC Or SND_LOOP Or SND_NODEFAULT)
 
     End Sub
 

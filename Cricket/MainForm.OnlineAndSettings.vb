@@ -937,8 +937,8 @@ Partial Public Class MainForm
 
         BtnHangUp.Visible = True
 
-        ' wdir "I" marks the call as incoming.
-        wdir = "I"
+        ' callDirection "I" marks the call as incoming.
+        callDirection = "I"
         callt1.Text = "I"
 
         ' With record-all on, every answered call starts recording.
@@ -946,7 +946,7 @@ Partial Public Class MainForm
             CheckStartRecording.Checked = True
         End If
 
-        wdir = "I"
+        callDirection = "I"
         callt.Text = "I"
         recordClick.Enabled = True
 

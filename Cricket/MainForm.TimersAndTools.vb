@@ -263,7 +263,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub callName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles callName.TextChanged
-        namee = callName.Text
+        callerName = callName.Text
     End Sub
 
     Private Sub FirstStart_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstStart.Tick
@@ -396,15 +396,15 @@ Partial Public Class MainForm
                 If cidLine1.Text = "Line-1 : FREE" And cidLine2.Text = "Line-2 : FREE" Then calltime = calllenLab.Text
                 If cidLine1.Text = "Line-1 : BUSY" And cidLine2.Text = "Line-2 : FREE" Then calltime = calllenLab1.Text
 
-                wdir = "I"
+                callDirection = "I"
                 callt1.Text = "M"
-                If namee = "" Then namee = "NA"
-                i = "1"
+                If callerName = "" Then callerName = "NA"
+                callLogMode = "1"
 
                 ' CSV field order: milTxT, caller number, calltime, name, MM/dd/yy date, hh:mm
                 ' tt time, direction "I", and "1". The fields are joined by commas without
                 ' quoting.
-                CeeEye = milTxT.Text & "," & asco & "," & calltime & "," & Trim(namee) & "," & dout & "," & mout & "," & wdir & "," & i
+                CeeEye = milTxT.Text & "," & asco & "," & calltime & "," & Trim(callerName) & "," & dout & "," & mout & "," & callDirection & "," & callLogMode
 
                 ' The same row is appended to the monthly file (e.g. "03calllog.csv") and then to
                 ' the daily file (e.g. "0305calllog.csv"). dateTxT and dayTxT are set once in
@@ -469,5 +469,5 @@ Partial Module Module2
     ''' Index 0 is contactsFrm.TextBox1 through index 11, TextBox12, taken from the contactsFrm
     ''' default instance.
     ''' </summary>
-    Public mytext2() As TextBox = {contactsFrm.TextBox1, contactsFrm.TextBox2, contactsFrm.TextBox3, contactsFrm.TextBox4, contactsFrm.TextBox5, contactsFrm.TextBox6, contactsFrm.TextBox7, contactsFrm.TextBox8, contactsFrm.TextBox9, contactsFrm.TextBox10, contactsFrm.TextBox11, contactsFrm.TextBox12}
+    Public phoneListBoxes() As TextBox = {contactsFrm.TextBox1, contactsFrm.TextBox2, contactsFrm.TextBox3, contactsFrm.TextBox4, contactsFrm.TextBox5, contactsFrm.TextBox6, contactsFrm.TextBox7, contactsFrm.TextBox8, contactsFrm.TextBox9, contactsFrm.TextBox10, contactsFrm.TextBox11, contactsFrm.TextBox12}
 End Module

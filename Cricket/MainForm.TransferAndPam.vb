@@ -60,20 +60,20 @@ Partial Public Class MainForm
                 callLength = calllenLab1.Text
             End If
 
-            ' The hang-up handlers log whatever wdir holds, so after a reject they log "I" until
-            ' wdir is changed.
-            wdir = "I"
+            ' The hang-up handlers log whatever callDirection holds, so after a reject they log "I" until
+            ' callDirection is changed.
+            callDirection = "I"
 
             callt1.Text = "M"
 
-            ' This also changes the shared namee field, so later log lines see "NA" until it is
+            ' This also changes the shared callerName field, so later log lines see "NA" until it is
             ' set again.
-            If (namee = "") Then namee = "NA"
+            If (callerName = "") Then callerName = "NA"
 
             logMode = "1"
             ' Field order is milTxT, caller number, length, name, date, time, direction, mode. A
             ' reject always logs length 0 and mode "1".
-            sOutstr = milTxT.Text + "," + temp7 + ",0," + Trim(namee) + "," + aDate + "," + aTime + "," + wdir + "," + logMode
+            sOutstr = milTxT.Text + "," + temp7 + ",0," + Trim(callerName) + "," + aDate + "," + aTime + "," + callDirection + "," + logMode
 
             ' open call log
             callFileName = "C:\powerdialer\logs\" + dateTxT.Text + "calllog.csv"
@@ -601,10 +601,10 @@ Partial Public Class MainForm
             temp7 = cidLogNum2.Text
         End If
 
-        If (namee = "") Then namee = "NA"
+        If (callerName = "") Then callerName = "NA"
 
         logMode = "2"
-        sOutstr = milTxT.Text + "," + temp7 + "," + calllenLab1.Text + "," + Trim(namee) + "," + aDate + "," + aTime + "," + wdir + "," + logMode
+        sOutstr = milTxT.Text + "," + temp7 + "," + calllenLab1.Text + "," + Trim(callerName) + "," + aDate + "," + aTime + "," + callDirection + "," + logMode
 
         ' open call log
         callFileName = "C:\powerdialer\logs\" + dateTxT.Text + "calllog.csv"
@@ -742,10 +742,10 @@ Partial Public Class MainForm
             temp7 = cidLogNum2.Text
         End If
 
-        If (namee = "") Then namee = "NA"
+        If (callerName = "") Then callerName = "NA"
 
         logMode = "1"
-        sOutstr = milTxT.Text + "," + temp7 + "," + calllenLab1.Text + "," + Trim(namee) + "," + aDate + "," + aTime + "," + wdir + "," + logMode
+        sOutstr = milTxT.Text + "," + temp7 + "," + calllenLab1.Text + "," + Trim(callerName) + "," + aDate + "," + aTime + "," + callDirection + "," + logMode
 
         ' open call log
         callFileName = "C:\powerdialer\logs\" + dateTxT.Text + "calllog.csv"

@@ -69,10 +69,10 @@ Partial Public Class MainForm
     Private m_arrayAllowSpeakConf() As Boolean
     Private m_arrayListenLeftSpk() As Boolean
     Private m_arrayListenRightSpk() As Boolean
-    Private namee As String
-    Private calleridring As String = ""
-    Private wdir As String
-    Private i As String
+    Private callerName As String
+    Private ringCallerName As String = ""
+    Private callDirection As String
+    Private callLogMode As String
     Private wpam As Integer
 
 

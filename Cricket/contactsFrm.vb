@@ -3,7 +3,7 @@ Imports System.IO
 Public Class contactsFrm
 
     ''' <summary>
-    ''' Closing only hides the list: Module2.mytext2 holds these boxes, which loadBook fills. The
+    ''' Closing only hides the list: Module2.phoneListBoxes holds these boxes, which loadBook fills. The
     ''' boxes are saved back to the phone-list file, one entry a line.
     ''' </summary>
     Private Sub contactsFrm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -11,7 +11,7 @@ Public Class contactsFrm
         e.Cancel = True
         Hide()
         Dim sw As New StreamWriter("C:\powerdialer\bin\phonelist.txt", False)
-        For Each Entry As TextBox In mytext2
+        For Each Entry As TextBox In phoneListBoxes
             sw.WriteLine(Entry.Text)
         Next
         sw.Close()
