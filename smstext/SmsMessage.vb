@@ -9,7 +9,7 @@ Public Class SmsMessage
         On Error Resume Next
         ' Written between fields and used again to split on load, so a row "1" | "Hi" is stored as
         ' 1","Hi and reads back as two cells.
-        Dim Ddelimeter As String = """," & """"
+        Dim Delim As String = """," & """"
 
         ' The query is deferred, so the grid is read only when the file is written, after the user
         ' confirms. Empty cells are written as "".
@@ -17,8 +17,8 @@ Public Class SmsMessage
                    Where Not row.IsNewRow
                    Select Array.ConvertAll(row.Cells.Cast(Of DataGridViewCell).ToArray, Function(c) If(c.Value IsNot Nothing, c.Value.ToString, ""))
 
-        Dim play As Integer = MsgBox("Are your sure you want to Save this message?", vbYesNoCancel, "Save this message?")
-        Select Case play
+        Dim answer As Integer = MsgBox("Are your sure you want to Save this message?", vbYesNoCancel, "Save this message?")
+        Select Case answer
             Case vbCancel
                 Exit Sub
             Case vbNo
@@ -30,7 +30,7 @@ Public Class SmsMessage
         ' written, the grid keeps the edits.
         Using sw As New System.IO.StreamWriter("C:\Powerdialer\smsmessages\smsmessages.csv")
             For Each r In rows
-                sw.WriteLine(String.Join(Ddelimeter, r))
+                sw.WriteLine(String.Join(Delim, r))
             Next
         End Using
         If Err.Number <> 0 Then
@@ -42,49 +42,45 @@ Public Class SmsMessage
 
         ' Reloads from the saved file so the grid shows exactly what was written.
         DataGridView1.Rows.Clear()
-        Dim mystreaming As String = ""
-        Dim Delim As String = """," & """"
+        Dim csvLine As String = ""
 
-        Dim MyFile As String = filename
-        If File.Exists(MyFile) Then
+        If File.Exists(filename) Then
 
 
-            Dim smss As StreamReader = New StreamReader(MyFile, System.Text.Encoding.UTF8)
-            Do While smss.Peek <> -1
-                mystreaming = smss.ReadLine
-                Dim results() As String = Split(mystreaming, Delim)
+            Dim reader As StreamReader = New StreamReader(filename, System.Text.Encoding.UTF8)
+            Do While reader.Peek <> -1
+                csvLine = reader.ReadLine
+                Dim results() As String = Split(csvLine, Delim)
                 DataGridView1.Rows.Add(results)
 
             Loop
-            smss.Close()
+            reader.Close()
         Else
             MsgBox("File Does Not Exist")
         End If
 
     End Sub
 
-    Private Sub Form3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub SmsMessage_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         DataGridView1.Rows.Clear()
 
-        Dim mystreaming As String = ""
+        Dim csvLine As String = ""
         Dim Delim As String = """," & """"
         filename = "C:\Powerdialer\smsmessages\smsmessages.csv"
-        Dim MyFile As String = filename
-        If File.Exists(MyFile) Then
+        If File.Exists(filename) Then
 
-            Dim smss As StreamReader = New StreamReader(MyFile, System.Text.Encoding.UTF8)
-            Do While smss.Peek <> -1
-                mystreaming = smss.ReadLine
-                Dim results() As String = Split(mystreaming, Delim)
+            Dim reader As StreamReader = New StreamReader(filename, System.Text.Encoding.UTF8)
+            Do While reader.Peek <> -1
+                csvLine = reader.ReadLine
+                Dim results() As String = Split(csvLine, Delim)
                 DataGridView1.Rows.Add(results)
 
             Loop
-            smss.Close()
+            reader.Close()
         Else
-            Dim wriFILE4 As String = "C:\Powerdialer\smsmessages\smsmessages.csv"
-            Dim WriteCount4 As New System.IO.StreamWriter(wriFILE4, True)
-            WriteCount4.WriteLine("1" & Delim & "This is your first TEXT message click to edit.")
-            WriteCount4.Close()
+            Dim writer As New System.IO.StreamWriter("C:\Powerdialer\smsmessages\smsmessages.csv", True)
+            writer.WriteLine("1" & Delim & "This is your first TEXT message click to edit.")
+            writer.Close()
             MessageBox.Show("A new Message has been created.", "New message created.", MessageBoxButtons.OK)
             Timer2.Enabled = True
         End If
@@ -94,10 +90,10 @@ Public Class SmsMessage
         Try
             If e.RowIndex >= 0 Then
 
-                Dim SELECTEDrow As DataGridViewRow = Me.DataGridView1.Rows(e.RowIndex)
+                Dim selectedRow As DataGridViewRow = Me.DataGridView1.Rows(e.RowIndex)
                 ' "message" is the column Name set in the designer. An empty cell has no Value,
                 ' and the Catch then leaves the main box unchanged.
-                smsMain.Message.Text = SELECTEDrow.Cells("message").Value.ToString
+                smsMain.Message.Text = selectedRow.Cells("message").Value.ToString
                 smsMain.Message.Select()
             End If
         Catch ex As Exception
