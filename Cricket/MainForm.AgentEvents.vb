@@ -9,7 +9,6 @@ Partial Public Class MainForm
         On Error Resume Next
         RedialClick.Enabled = True
         Dim strFile As String
-        Dim strLine As String
         Dim lineno As String = 0
         StopDialTone()
         ' Str puts a leading space before a positive number, so this logs "Line- 1". The list
@@ -21,14 +20,12 @@ Partial Public Class MainForm
         RejectClick.Visible = False
         PopUrlClick.Visible = False
         Dim phonenumm, timelen As String
-        Dim linename As String
+        Dim logRow As String
         Dim SWriter, nwriter As StreamWriter
-        Dim ddCalltime, ddCalldate, ddPhoneNumm As String
+        Dim callDate, callTime As String
         Dim fday As Date = Date.Now
-        ddCalltime = "hh:mm tt"
-        ddCalldate = "MM/dd/yy"
-        ddPhoneNumm = fday.ToString(ddCalltime)
-        ddCalldate = fday.ToString(ddCalldate)
+        callTime = fday.ToString("hh:mm tt")
+        callDate = fday.ToString("MM/dd/yy")
         phonenumm = "NO CID"
         If lineno = 0 Then
             phonenumm = cidLogNum1.Text
@@ -54,26 +51,23 @@ Partial Public Class MainForm
             callLogMode = "1"
             ' The CSV columns are id, number, length, name, date, 12-hour time, callDirection and "1". No
             ' field is quoted, so a comma in any of them shifts the columns.
-            linename = milTxT.Text & "," & phonenumm & "," & timelen & "," & Trim(callerName) & "," & ddCalldate & "," & ddPhoneNumm & "," & callDirection & "," & callLogMode
+            logRow = milTxT.Text & "," & phonenumm & "," & timelen & "," & Trim(callerName) & "," & callDate & "," & callTime & "," & callDirection & "," & callLogMode
 
-            strLine = linename
             ' The same row is appended to a daily file and to a date-plus-day file. StreamWriter
             ' in append mode creates either file if it is missing.
             strFile = "C:\powerdialer\logs\" & dateTxT.Text & "calllog.csv"
             SWriter = New StreamWriter(strFile, True)
-            SWriter.WriteLine(strLine)
+            SWriter.WriteLine(logRow)
             SWriter.Close()
             strFile = "C:\powerdialer\logs\" & dateTxT.Text & dayTxT.Text & "calllog.csv"
             nwriter = New StreamWriter(strFile, True)
-            nwriter.WriteLine(strLine)
+            nwriter.WriteLine(logRow)
             nwriter.Close()
             CIDNameLab.Text = ""
             callName.Text = ""
             Statustxt.Text = "Ready..."
-            Dim hang As String
-            hang = "c:\powerdialer\clicktocall\hangup.txt"
             ' Writes the hangup command to hangup.txt for the click-to-call side.
-            WriteINI("System", "command", "hangup", hang)
+            WriteINI("System", "command", "hangup", "c:\powerdialer\clicktocall\hangup.txt")
         End If
         BtnSaveToWaveFile.PerformClick()
         Statustxt.Text = "Ready..."
@@ -439,7 +433,7 @@ jumpo:
 
     Private Sub CheckStartRecording_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckStartRecording.CheckedChanged
         On Error Resume Next
-        Dim m_nLine As Integer
+        Dim nLine As Integer
         Dim bRec As Boolean
         If CheckStartRecording.Checked Then
             CheckStartRecording.Text = "Stop Recording Call"
@@ -448,32 +442,30 @@ jumpo:
             CheckStartRecording.Text = "Start Recording Call"
         End If
         Dim fday As Date = Date.Now
-        Dim appendDate As String
-        Dim FileLen As String
-        appendDate = "MMdd HHmm ss"
-        Dim NoCid As String
+        Dim recordingPath As String
+        Dim dateStamp As String
 
-        m_nLine = ListLines.SelectedIndex
+        nLine = ListLines.SelectedIndex
         If CheckStartRecording.Checked Then
             ' The recording name is number_MMdd HHmm ss.wav, for example "5551234_0315 1402 09.wav".
             ' It is built when recording starts; on stop it stays, so the save writes the file it names.
-            NoCid = fday.ToString(appendDate)
+            dateStamp = fday.ToString("MMdd HHmm ss")
             recordNameTxT.Text = ""
 
             ' An empty path falls back to the messages folder before the name is built.
             If filePathTxt.Text = "" Then
                 filePathTxt.Text = "c:\powerdialer\messages"
             End If
-            FileLen = Trim(filePathTxt.Text) & "\" & Trim(PhoneNumTxT.Text) & "_" & NoCid & ".wav"
-            Me.recordNameTxT.Text = Trim(PhoneNumTxT.Text) & "_" & NoCid & ".wav"
-            EditSaveFileName.Text = FileLen
-            bRec = VaxSIPUserAgentOCX.StartRecording(m_nLine, 2, True)
+            recordingPath = Trim(filePathTxt.Text) & "\" & Trim(PhoneNumTxT.Text) & "_" & dateStamp & ".wav"
+            Me.recordNameTxT.Text = Trim(PhoneNumTxT.Text) & "_" & dateStamp & ".wav"
+            EditSaveFileName.Text = recordingPath
+            bRec = VaxSIPUserAgentOCX.StartRecording(nLine, 2, True)
             If bRec = False Then
                 ErrorMessages()
                 Exit Sub
             End If
         Else
-            bRec = VaxSIPUserAgentOCX.StopRecording(m_nLine)
+            bRec = VaxSIPUserAgentOCX.StopRecording(nLine)
         End If
     End Sub
 

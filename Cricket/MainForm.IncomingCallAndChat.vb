@@ -9,14 +9,14 @@ Partial Public Class MainForm
         ' to the next statement instead of aborting the handler.
         On Error Resume Next
 
-        Dim fname As String
-        Dim path1 As String
+        Dim strFile As String
+        Dim strDayFile As String
 
-        Dim strTime As String
-        Dim file As StreamWriter
-        Dim file1 As StreamWriter
+        Dim logRow As String
+        Dim logWriter As StreamWriter
+        Dim callerWriter As StreamWriter
 
-        Dim add As String = ""
+        Dim callerNumber As String = ""
 
         If multiCallChk.Checked = True Then
             TransferPanel.Left = 10
@@ -24,8 +24,8 @@ Partial Public Class MainForm
         End If
 
         ' FindString is a case-insensitive prefix match, so a repeated event for a callId already
-        ' listed adds nothing. In that case add stays "" for the line slots below.
-        If ListIncomingCallIds.FindString(e.callId) = -1 Then
+        ' listed adds nothing. In that case callerNumber stays "" for the line slots below.
+        If ListIncomingCallIds.FindString(e.callId) = ListBox.NoMatches Then
             ListIncomingCallIds.Items.Add(e.callId)
 
             If e.displayName.Length <> 0 Then
@@ -43,21 +43,21 @@ Partial Public Class MainForm
                     CIDNameLab.Text = Mid(CIDNameLab.Text, 3, 50)
                 End If
 
-                add = e.userName
+                callerNumber = e.userName
 
-                If Mid(add, 1, 1) = "+" Then
+                If Mid(callerNumber, 1, 1) = "+" Then
                     ' "+15551234567" becomes "15551234567"; Mid keeps at most 11 digits.
-                    add = Mid(add, 2, 11)
+                    callerNumber = Mid(callerNumber, 2, 11)
                 End If
 
                 ' Numbers shorter than 10 digits are kept as they are.
-                If Len(add) < 10 Then
+                If Len(callerNumber) < 10 Then
 
                 Else
-                    If Mid(add, 1, 1) = "1" Then
+                    If Mid(callerNumber, 1, 1) = "1" Then
                         ' Drops a leading country digit "1", e.g. "15551234567" becomes
                         ' "5551234567".
-                        add = Mid(add, 2, 11)
+                        callerNumber = Mid(callerNumber, 2, 11)
                     End If
                 End If
 
@@ -65,7 +65,7 @@ Partial Public Class MainForm
                 ' Without a display name, the user name is shown and taken as the number.
                 ListIncomingCall.Items.Add("CLI: " + e.userName)
                 CIDNameLab.Text = e.userName
-                add = e.userName
+                callerNumber = e.userName
 
                 If Mid(CIDNameLab.Text, 2, 1) = "#" Then
                     CIDNameLab.Text = Mid(CIDNameLab.Text, 3, 50)
@@ -81,10 +81,10 @@ Partial Public Class MainForm
             ringCallerName = ""
             ringCallerName = callerName
 
-            add = Trim(add)
-            CIDPhone.Text = add
-            EditPhoneNo.Text = add
-            PhoneNumTxT.Text = add
+            callerNumber = Trim(callerNumber)
+            CIDPhone.Text = callerNumber
+            EditPhoneNo.Text = callerNumber
+            PhoneNumTxT.Text = callerNumber
         End If
 
 
@@ -97,9 +97,9 @@ Partial Public Class MainForm
 
         ' caller.txt holds a single line: the number currently in EditPhoneNo.
         Kill("c:\powerdialer\bin\caller.txt")
-        file1 = New StreamWriter("c:\powerdialer\bin\caller.txt", False)
-        file1.WriteLine(EditPhoneNo.Text)
-        file1.Dispose()
+        callerWriter = New StreamWriter("c:\powerdialer\bin\caller.txt", False)
+        callerWriter.WriteLine(EditPhoneNo.Text)
+        callerWriter.Dispose()
 
         ' In multi-line mode the FREE/BUSY label text decides which slot gets the number. When
         ' both lines are busy, no slot is set, and this branch still returns without logging a
@@ -107,7 +107,7 @@ Partial Public Class MainForm
         If multiCallChk.Checked = True Then
 
             If cidLine1.Text = "Line-1 : FREE" And cidLine2.Text = "Line-2 : FREE" Then
-                cidLogNum1.Text = add
+                cidLogNum1.Text = callerNumber
             End If
 
             If cidLine1.Text = "Line-1 : FREE" And cidLine2.Text = "Line-2 : FREE" Then
@@ -115,7 +115,7 @@ Partial Public Class MainForm
             End If
 
             If cidLine1.Text = "Line-1 : BUSY" And cidLine2.Text = "Line-2 : FREE" Then
-                cidLogNum2.Text = add
+                cidLogNum2.Text = callerNumber
             End If
 
             If cidLine1.Text = "Line-1 : BUSY" And cidLine2.Text = "Line-2 : FREE" Then
@@ -127,7 +127,7 @@ Partial Public Class MainForm
             End If
 
             If cidLine2.Text = "Line-2 : BUSY" And cidLine1.Text = "Line-1 : FREE" Then
-                cidLogNum1.Text = add
+                cidLogNum1.Text = callerNumber
             End If
 
             e.displayName = ""
@@ -149,11 +149,11 @@ Partial Public Class MainForm
         Else
             '1 is free
             If cidLine1.Text = "Line-1 : FREE" And cidLine2.Text = "Line-2 : FREE" Then
-                cidLogNum1.Text = add
+                cidLogNum1.Text = callerNumber
             End If
 
             If cidLine1.Text = "Line-1 : BUSY" And cidLine2.Text = "Line-2 : FREE" Then
-                cidLogNum2.Text = add
+                cidLogNum2.Text = callerNumber
             End If
 
             If cidLine1.Text <> "Line-1 : BUSY" Then
@@ -171,18 +171,16 @@ Partial Public Class MainForm
         End If
 
 
-        cidLogNum2.Text = add
+        cidLogNum2.Text = callerNumber
         ' From here on, cidLine2 matches neither the FREE nor the BUSY text compared above.
         cidLine2.Text = "Line-2 : "
 
         Dim dtmCurrentTime As DateTime = DateTime.Now
-        Dim strFormatTime As String = "hh:mm tt"
-        Dim s As String = "MM/dd/yy"
         ' "hh:mm tt" gives 12-hour time such as "02:05 PM". In "MM/dd/yy" the "/" is replaced by
         ' the current culture's date separator.
-        Dim timee As String = dtmCurrentTime.ToString(strFormatTime)
+        Dim callTime As String = dtmCurrentTime.ToString("hh:mm tt")
 
-        Dim dater As String = dtmCurrentTime.ToString(s)
+        Dim callDate As String = dtmCurrentTime.ToString("MM/dd/yy")
 
         ' "M" marks the row as missed in both the label and the CSV direction field.
         callt1.Text = "M"
@@ -199,32 +197,32 @@ Partial Public Class MainForm
 
         ' Row layout: milTxT, number, 0, name, date, time, M, 2. Fields are not quoted, so a comma
         ' inside the name shifts the later columns.
-        strTime = milTxT.Text + ","
-        strTime = strTime + cidLogNum2.Text
-        strTime = strTime + ",0,"
-        strTime = strTime + Trim(callerName)
-        strTime = strTime + ","
-        strTime = strTime + dater
-        strTime = strTime + ","
-        strTime = strTime + timee
-        strTime = strTime + ","
-        strTime = strTime + callDirection
-        strTime = strTime + ","
-        strTime = strTime + callLogMode
+        logRow = milTxT.Text + ","
+        logRow = logRow + cidLogNum2.Text
+        logRow = logRow + ",0,"
+        logRow = logRow + Trim(callerName)
+        logRow = logRow + ","
+        logRow = logRow + callDate
+        logRow = logRow + ","
+        logRow = logRow + callTime
+        logRow = logRow + ","
+        logRow = logRow + callDirection
+        logRow = logRow + ","
+        logRow = logRow + callLogMode
 
         ' The row is appended to two files, one keyed by dateTxT and one by dateTxT plus dayTxT.
         ' Each file is created on first append, but the logs folder must already exist.
-        fname = "C:\powerdialer\logs\" + dateTxT.Text + "calllog.csv"
+        strFile = "C:\powerdialer\logs\" + dateTxT.Text + "calllog.csv"
 
-        file = New StreamWriter(fname, True)
-        file.WriteLine(strTime)
-        file.Close()
+        logWriter = New StreamWriter(strFile, True)
+        logWriter.WriteLine(logRow)
+        logWriter.Close()
 
-        path1 = "C:\powerdialer\logs\" + dateTxT.Text + dayTxT.Text + "calllog.csv"
+        strDayFile = "C:\powerdialer\logs\" + dateTxT.Text + dayTxT.Text + "calllog.csv"
 
-        file = New StreamWriter(path1, True)
-        file.WriteLine(strTime)
-        file.Close()
+        logWriter = New StreamWriter(strDayFile, True)
+        logWriter.WriteLine(logRow)
+        logWriter.Close()
 
         ' Clears the dial fields so the missed number is not left ready to call.
         missedCallLabel.Visible = True
@@ -252,8 +250,7 @@ Partial Public Class MainForm
             Button7.Visible = True
         End If
 
-        ' False compares as 0, i.e. CheckState.Unchecked.
-        If CheckBox2.CheckState = False Then
+        If CheckBox2.CheckState = CheckState.Unchecked Then
             Button7.Visible = False
         End If
 
@@ -357,14 +354,9 @@ Partial Public Class MainForm
 
     Private Sub StartTone()
 
-        Dim s1 As String
-        Dim strFindStr As String
         Dim intIndex As Integer
 
-        s1 = ringCallerName
-        strFindStr = "^"
-
-        intIndex = s1.IndexOf(strFindStr)
+        intIndex = ringCallerName.IndexOf("^")
 
         If multiCallChk.Checked = True Then
             'do nothing
@@ -646,7 +638,7 @@ Partial Public Class MainForm
         On Error Resume Next
 
         Dim szIniFile As String = "c:\powerdialer\bin\clickdialer.ini"
-        Dim ACCESS As String
+        Dim adminAccess As String
 
         AppTextBox.Text = ReadINI("System", "appname", szIniFile)
         ' Setting cusNumber fires its TextChanged handler, which derives the account fields. The
@@ -680,10 +672,10 @@ Partial Public Class MainForm
         Ring2CheckBox.Checked = ReadINI("System", "Ring2", szIniFile)
         progCombo.Text = ReadINI("System", "progdelay", szIniFile)
 
-        ACCESS = ReadINI("Data", "adminaccess", szIniFile)
+        adminAccess = ReadINI("Data", "adminaccess", szIniFile)
 
         ' Only "1" enables editing the customer number; nothing here disables it.
-        If ACCESS = "1" Then
+        If adminAccess = "1" Then
             cusNumber.Enabled = True
         End If
         telCheck.CheckState = ReadINI("System", "usetel", szIniFile)
@@ -698,14 +690,13 @@ Partial Public Class MainForm
         internationalChk.CheckState = ReadINI("System", "intCalls", szIniFile)
 
         Dim dtmCurrentTime As DateTime = DateTime.Now
-        Dim s As String = "ss"
-        Dim timee As String = dtmCurrentTime.ToString(s)
+        Dim seconds As String = dtmCurrentTime.ToString("ss")
 
 
         ' A random port is "57" followed by the current seconds, e.g. 42 seconds gives 5742, so
         ' the range is 5700 to 5759.
         If CheckBox1.CheckState = CheckState.Checked Then
-            portLabel.Text = "57" + timee
+            portLabel.Text = "57" + seconds
         End If
 
         ' Unchecked forces 5560, so the INI port survives only when the checkbox is indeterminate.
