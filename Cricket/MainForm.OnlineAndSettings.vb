@@ -12,7 +12,7 @@ Partial Public Class MainForm
     Sub SaveIniData()
 
         Dim ini_file As String = "C:\powerdialer\bin\clickdialer.ini"
-        Dim displayname As String
+        Dim digits As String
 
 
         Dim thechar As String
@@ -20,16 +20,16 @@ Partial Public Class MainForm
         Dim x As Integer
         On Error Resume Next
 
-        Dim recorder As String = "0"
+        Dim recordAllFlag As String = "0"
 
         Dim strTemp As String
         Dim nLenTemp As Integer
         If RecordAllCalls.Checked = True Then
-            ' recorder is a String, so the stored value is "1" or "0".
-            recorder = 1
+            ' recordAllFlag is a String, so the stored value is "1" or "0".
+            recordAllFlag = 1
         End If
         If RecordAllCalls.Checked = False Then
-            recorder = 0
+            recordAllFlag = 0
         End If
 
         WriteINI("System", "appname", AppTextBox.Text, ini_file)
@@ -44,7 +44,7 @@ Partial Public Class MainForm
         WriteINI("System", "SipProxy", EditAccountDomain.Text, ini_file)
         WriteINI("System", "OutBoundProxy", EditAccountSIPProxy.Text, ini_file)
         WriteINI("System", "byteSize", Trim(byteTxT.Text), ini_file)
-        WriteINI("System", "recordall", recorder, ini_file)
+        WriteINI("System", "recordall", recordAllFlag, ini_file)
         WriteINI("System", "wavpath", filePathTxt.Text, ini_file)
 
         WriteINI("System", "LMUser", LMUser.Text, ini_file)
@@ -80,7 +80,7 @@ Partial Public Class MainForm
         nLenTemp = Len(strTemp)
 
         thechar = ""
-        displayname = ""
+        digits = ""
 
         For x = 1 To nLenTemp
             thechar = Mid(strTemp, x, 1)
@@ -91,10 +91,10 @@ Partial Public Class MainForm
             If asciicode < 48 Or asciicode > 57 Then
                 thechar = ""
             End If
-            displayname = displayname & thechar
+            digits = digits & thechar
 
         Next x
-        EditAccountDisplayName.Text = displayname
+        EditAccountDisplayName.Text = digits
         ' Writes the Displayname key again, now holding only digits. This replaces the raw text
         ' written earlier in this method.
         WriteINI("System", "Displayname", EditAccountDisplayName.Text, ini_file)
@@ -102,10 +102,10 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim BlnDone As Boolean
+        Dim iniExists As Boolean
 
-        BlnDone = CheckIni("c:\powerdialer\bin\clickdialer.ini")
-        If BlnDone = True Then
+        iniExists = CheckIni("c:\powerdialer\bin\clickdialer.ini")
+        If iniExists = True Then
             LoadIniData()
         End If
 
@@ -118,7 +118,7 @@ Partial Public Class MainForm
         Dim asciicode As Integer
         Dim x As Integer
 
-        Dim displayname As String
+        Dim digits As String
 
 
         cusNumber.Text = UCase(cusNumber.Text)
@@ -129,7 +129,7 @@ Partial Public Class MainForm
         nLenTemp = Len(strTemp)
 
         thechar = ""
-        displayname = ""
+        digits = ""
 
         For x = 1 To nLenTemp
             thechar = Mid(strTemp, x, 1)
@@ -138,10 +138,10 @@ Partial Public Class MainForm
             If asciicode < 48 Or asciicode > 57 Then
                 thechar = ""
             End If
-            displayname = displayname & thechar
+            digits = digits & thechar
 
         Next x
-        EditAccountDisplayName.Text = displayname
+        EditAccountDisplayName.Text = digits
         ' An empty digits-only caller ID stops the save, so SaveIniData never stores a blank
         ' Displayname from here.
         If EditAccountDisplayName.Text = "" Then
@@ -186,9 +186,9 @@ Partial Public Class MainForm
 
         On Error Resume Next
 
-        Dim trimmedText As String
+        Dim clipText As String
 
-        trimmedText = My.Computer.Clipboard.GetText()
+        clipText = My.Computer.Clipboard.GetText()
 
         If byteTxT.Text = "" Then
             ' With no limit set, clipboard text over 15 characters is ignored.
@@ -196,11 +196,11 @@ Partial Public Class MainForm
         End If
 
         Dim clipLen As String
-        clipLen = Len(trimmedText)
+        clipLen = Len(clipText)
 
         ' The length is checked on the raw text before non-digits are stripped. "(555) 123-4567"
         ' is 14 characters and passes the default limit of 15.
-        If Len(trimmedText) > Val(byteTxT.Text) Then
+        If Len(clipText) > Val(byteTxT.Text) Then
             Exit Sub
         Else
 
@@ -210,13 +210,13 @@ Partial Public Class MainForm
             Dim asciicode As Integer
             Dim x As Integer
 
-            Dim displayname As String
+            Dim digits As String
 
-            strTemp = trimmedText
+            strTemp = clipText
             nLenTemp = Len(strTemp)
 
             thechar = ""
-            displayname = ""
+            digits = ""
 
             For x = 1 To nLenTemp
                 thechar = Mid(strTemp, x, 1)
@@ -225,28 +225,26 @@ Partial Public Class MainForm
                 If asciicode < 48 Or asciicode > 57 Then
                     thechar = ""
                 End If
-                displayname = displayname & thechar
+                digits = digits & thechar
 
             Next x
 
 
-            Dim dCheck As String
-            Dim checkBeg As String
+            Dim firstDigit As String
 
-            dCheck = displayname
-            checkBeg = Mid(dCheck, 1, 1)
+            firstDigit = Mid(digits, 1, 1)
             ' A leading country code 1 is dropped and at most 10 digits are kept. "15551234567"
             ' becomes "5551234567".
-            If checkBeg = "1" Then
-                displayname = Mid(dCheck, 2, 10)
+            If firstDigit = "1" Then
+                digits = Mid(digits, 2, 10)
             End If
 
 
 
-            EditPhoneNo.Text = displayname
+            EditPhoneNo.Text = digits
 
 
-            PhoneNumTxT.Text = displayname
+            PhoneNumTxT.Text = digits
 
 
             If internationalChk.CheckState = CheckState.Checked Then
@@ -334,7 +332,7 @@ Partial Public Class MainForm
 
             VaxSIPUserAgentOCX.SetLicenceKey("VAXVOIP-LICENCE-KEY-PLACEHOLDER")
 
-            Dim sip2 As String
+            Dim userAgentTag As String
 
             ' The SIP password is always built from the customer number plus the extension
             ' password with leading spaces removed. Any text typed into the password box is
@@ -364,9 +362,9 @@ Partial Public Class MainForm
 
             ' The user-agent string carries at most the first 10 characters of the customer
             ' number.
-            sip2 = Mid(cusNumber.Text, 1, 10)
+            userAgentTag = Mid(cusNumber.Text, 1, 10)
 
-            VaxSIPUserAgentOCX.SetUserAgentSIP("SPv32 " & sip2)
+            VaxSIPUserAgentOCX.SetUserAgentSIP("SPv32 " & userAgentTag)
             If CheckEchoCancel.Checked = True Then
                 VaxSIPUserAgentOCX.EnableEchoNoiseCancellation()
             Else
@@ -622,9 +620,9 @@ Partial Public Class MainForm
         On Error Resume Next
 
 
-        Dim recentphone As String
+        Dim lastNumber As String
 
-        Dim sfile As String
+        Dim lastNumberFile As String
         Dim sr As StreamReader
 
         Dim strTemp As String
@@ -633,24 +631,24 @@ Partial Public Class MainForm
         Dim asciicode As Integer
         Dim x As Integer
 
-        sfile = "C:\powerdialer\bin\lastnumbercalled.txt"
+        lastNumberFile = "C:\powerdialer\bin\lastnumbercalled.txt"
 
-        sr = New StreamReader(sfile)
-        recentphone = sr.ReadToEnd()
+        sr = New StreamReader(lastNumberFile)
+        lastNumber = sr.ReadToEnd()
         sr.Close()
 
         ' Redial stays disabled after use. This method never enables it again.
         RedialClick.Enabled = False
 
-        Dim displayname As String
+        Dim digits As String
 
 
-        strTemp = recentphone
+        strTemp = lastNumber
 
         nLenTemp = Len(strTemp)
 
         thechar = ""
-        displayname = ""
+        digits = ""
 
         For x = 1 To nLenTemp
             thechar = Mid(strTemp, x, 1)
@@ -659,13 +657,13 @@ Partial Public Class MainForm
             If asciicode < 48 Or asciicode > 57 Then
                 thechar = ""
             End If
-            displayname = displayname & thechar
+            digits = digits & thechar
 
         Next x
 
 
-        EditPhoneNo.Text = displayname
-        PhoneNumTxT.Text = displayname
+        EditPhoneNo.Text = digits
+        PhoneNumTxT.Text = digits
 
 
         ' Redial needs at least 10 digits. Unlike the clipboard path, no leading 1 is stripped and
@@ -681,27 +679,25 @@ Partial Public Class MainForm
 
     Private Sub timelab_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timetick.Tick
 
-        Dim fulltime As String
-        Dim thetime As String
+        Dim callSeconds As String
         Dim hours As String
         Dim minutes As String
         Dim seconds As String
 
 
-        thetime = Now()
-        dateLab.Text = thetime
+        dateLab.Text = Now()
 
         ' Both call-length counters go up by one per tick. The value is shown as seconds.
         calllenLab.Text = Val(calllenLab.Text) + 1
         calllenLab1.Text = Val(calllenLab1.Text) + 1
 
-        fulltime = Val(calllenLab.Text)
+        callSeconds = Val(calllenLab.Text)
 
         ' Integer division splits the count. For example, 3725 gives 1 hour, 2 minutes and 5
         ' seconds, shown as "01:02:05".
-        hours = Val(fulltime) \ 3600
-        minutes = Val(fulltime - Val(hours * 3600)) \ 60
-        seconds = fulltime - (Val(hours * 3600) + Val(minutes * 60))
+        hours = Val(callSeconds) \ 3600
+        minutes = Val(callSeconds - Val(hours * 3600)) \ 60
+        seconds = callSeconds - (Val(hours * 3600) + Val(minutes * 60))
 
         ' These checks pad single digits to two places. Values of 10 or more are shown unchanged,
         ' so hours above 99 simply widen.
@@ -876,12 +872,12 @@ Partial Public Class MainForm
 
         Else
 
-            Dim SendtoText2 As String
+            Dim crmUrl As String
 
             ' Each query value is escaped, so spaces or "&" in credentials or the phone number
             ' cannot break the query string.
-            SendtoText2 = "http://app.crmtool.net/lm_sp.asp?u=" & Uri.EscapeDataString(LMUser.Text) & "&p=" & Uri.EscapeDataString(LMPass.Text) & "&w=" & Uri.EscapeDataString(LMWGroup.Text) & "&phone=" & Uri.EscapeDataString(CIDPhone.Text)
-            System.Diagnostics.Process.Start(SendtoText2)
+            crmUrl = "http://app.crmtool.net/lm_sp.asp?u=" & Uri.EscapeDataString(LMUser.Text) & "&p=" & Uri.EscapeDataString(LMPass.Text) & "&w=" & Uri.EscapeDataString(LMWGroup.Text) & "&phone=" & Uri.EscapeDataString(CIDPhone.Text)
+            System.Diagnostics.Process.Start(crmUrl)
 
         End If
 
