@@ -5,8 +5,8 @@ Partial Public Class MainForm
 
     Private Sub RejectClick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RejectClick.Click, BtnReject.Click
         Dim CallId As String, i As Integer, logMode As String
-        Dim temp2, temp5, temp6, temp7 As String
-        Dim sOutstr, callFileName As String
+        Dim temp2, temp5, logNumber As String
+        Dim logRow, callFileName As String
         Dim fs1 As StreamWriter
         Dim bRetCode As Boolean
 
@@ -23,14 +23,14 @@ Partial Public Class MainForm
         Else
             StopTone()
 
-            temp7 = "NO CID"
+            logNumber = "NO CID"
             ' The caller number is read while the row is still selected, because
             ' RemoveCallIdFromList can leave SelectedIndex at -1.
             If (ListIncomingCall.SelectedIndex = 0) Then
-                temp7 = cidLogNum1.Text
+                logNumber = cidLogNum1.Text
             End If
             If (ListIncomingCall.SelectedIndex = 1) Then
-                temp7 = cidLogNum2.Text
+                logNumber = cidLogNum2.Text
             End If
 
             RemoveCallIdFromList(CallId)
@@ -41,16 +41,14 @@ Partial Public Class MainForm
             PopUrlClick.Visible = False
             EditPhoneNo.Text = ""
 
-            Dim DateAndTime As Date
-            DateAndTime = Date.Now
-            Dim aTime, aDate, temp4, callLength As String
+            Dim logStamp As Date
+            logStamp = Date.Now
+            Dim logTime, logDate, callLength As String
 
-            temp4 = "hh:mm tt"
             ' The "/" in this format is replaced by the current culture's date separator. "hh" is
             ' a 12-hour clock and "tt" adds the AM/PM mark, as in "03:07 PM".
-            temp6 = "MM/dd/yy"
-            aTime = DateAndTime.ToString(temp4)
-            aDate = DateAndTime.ToString(temp6)
+            logTime = logStamp.ToString("hh:mm tt")
+            logDate = logStamp.ToString("MM/dd/yy")
 
             callLength = "0"
             If (cidLine1.Text = "Line-1 : FREE") And (cidLine2.Text = "Line-2 : FREE") Then
@@ -73,20 +71,20 @@ Partial Public Class MainForm
             logMode = "1"
             ' Field order is milTxT, caller number, length, name, date, time, direction, mode. A
             ' reject always logs length 0 and mode "1".
-            sOutstr = milTxT.Text + "," + temp7 + ",0," + Trim(callerName) + "," + aDate + "," + aTime + "," + callDirection + "," + logMode
+            logRow = milTxT.Text + "," + logNumber + ",0," + Trim(callerName) + "," + logDate + "," + logTime + "," + callDirection + "," + logMode
 
             ' open call log
             callFileName = "C:\powerdialer\logs\" + dateTxT.Text + "calllog.csv"
             ' The second argument appends to the file and creates it when missing. A missing logs
             ' folder throws here with no handler, after the call is already rejected.
             fs1 = New StreamWriter(callFileName, True)
-            fs1.WriteLine(sOutstr)
+            fs1.WriteLine(logRow)
             fs1.Close()
             ' The same line goes to a second file whose name also holds dayTxT, so both files must
             ' get every record.
             callFileName = "C:\powerdialer\logs\" + dateTxT.Text + dayTxT.Text + "calllog.csv"
             fs1 = New StreamWriter(callFileName, True)
-            fs1.WriteLine(sOutstr)
+            fs1.WriteLine(logRow)
             fs1.Close()
             callt1.Text = ""
             CallStateTxT.Text = ""
@@ -100,18 +98,17 @@ Partial Public Class MainForm
 
         ' Any failure in Process.Start is skipped without a message.
         On Error Resume Next
-        Dim l1, l2, l3, ul As String
-        Dim s1 As String = ""
+        Dim dashedNumber, l2, l3 As String
         Dim t2, t3 As String
-        Dim uf1 As String = ""
+        Dim url As String = ""
         ' With no caller number, no page is opened.
         If (CIDPhone.Text = "") Then Exit Sub
         If (AppTextBox.Text = Trim("Xpress")) Then
             ' The values are joined into the query unescaped, so an "&" or "=" in them changes the
             ' parameters.
-            uf1 = "https://lx.leadmastercrm.com/lm_sp.asp?u=" + LMUser.Text + "&p=" _
+            url = "https://lx.leadmastercrm.com/lm_sp.asp?u=" + LMUser.Text + "&p=" _
             + LMPass.Text + "&w=" + LMWGroup.Text + "&phone=" + CIDPhone.Text
-            System.Diagnostics.Process.Start(uf1)
+            System.Diagnostics.Process.Start(url)
         ElseIf (AppTextBox.Text = Trim("XpressTAS")) Then
             PopUrlClick.Visible = False
             Do
@@ -119,24 +116,23 @@ Partial Public Class MainForm
             Loop Until Len(t2 >= 10)
             PopUrlClick.Visible = True
             CIDPhone.Text = t2
-            ul = "https://lx.leadmastercrm.com/lm_sp.asp?u=" + LMUser.Text + "&p=" _
+            url = "https://lx.leadmastercrm.com/lm_sp.asp?u=" + LMUser.Text + "&p=" _
             + LMPass.Text + "&w=" + LMWGroup.Text + "&phone=" + CIDPhone.Text
-            uf1 = ul
-            System.Diagnostics.Process.Start(uf1)
+            System.Diagnostics.Process.Start(url)
         ElseIf (AppTextBox.Text = Trim("solve360")) Then
             ' The solve360 URL splices LMPass after the first three digits. Phone "5551234567"
             ' with LMPass "X" gives ".../phonenumber/555X1234567".
-            s1 = "https://secure.solve360.com/phonenumber/" & Mid(CIDPhone.Text, 1, 3) & Trim(LMPass.Text) & Mid(CIDPhone.Text, 4, 8)
-            System.Diagnostics.Process.Start(s1)
+            url = "https://secure.solve360.com/phonenumber/" & Mid(CIDPhone.Text, 1, 3) & Trim(LMPass.Text) & Mid(CIDPhone.Text, 4, 8)
+            System.Diagnostics.Process.Start(url)
         ElseIf (AppTextBox.Text = Trim("less")) Then
             t2 = Mid(CIDPhone.Text, 1, 3)
             t3 = Mid(CIDPhone.Text, 4, 3)
             l3 = Mid(CIDPhone.Text, 7, 4)
             ' A 10-digit "5551234567" becomes "555-123-4567". Shorter numbers leave short or empty
             ' groups, as in "555-12-".
-            l1 = t2 + "-" + t3 + "-" + l3
-            uf1 = "https://www.lessannoyingcrm.com/app/Browse?Search=" + l1
-            System.Diagnostics.Process.Start(uf1)
+            dashedNumber = t2 + "-" + t3 + "-" + l3
+            url = "https://www.lessannoyingcrm.com/app/Browse?Search=" + dashedNumber
+            System.Diagnostics.Process.Start(url)
         Else
             Exit Sub
         End If
@@ -144,9 +140,9 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub CallTranClick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CallTranClick.Click
-        Dim temp1, temp2, temp5 As String
-        Dim temp4 As Integer
-        Dim i, temp1Asc, temp2Len As Integer
+        Dim ch, entered, digits As String
+        Dim entryLength As Integer
+        Dim i, charCode, temp2Len As Integer
         Dim bRetCode As Boolean, line As Integer
 
 
@@ -155,27 +151,25 @@ Partial Public Class MainForm
         ' A transfer always dials out on the second line, index 1.
         ListLines.SelectedIndex = 1
         line = 1
-        temp5 = EditTransferPhoneNo.Text
         'for each number the user enters strip all char not 0 -9)
-        temp2 = temp5
-        temp4 = Len(temp2)
-        temp1 = ""
-        temp5 = ""
+        entered = EditTransferPhoneNo.Text
+        entryLength = Len(entered)
+        ch = ""
+        digits = ""
         ' Keeps only ASCII 0-9, as in "(555) 123-4567" to "5551234567". An entry with no digits
         ' dials an empty string.
-        For i = 1 To temp4 ' loop until end of string
-            temp1 = Mid(temp2, i, 1)
-            temp1Asc = Val(Asc(temp1))
+        For i = 1 To entryLength ' loop until end of string
+            ch = Mid(entered, i, 1)
+            charCode = Asc(ch)
             ' check the digits 0 - 9
-            If (temp1Asc < 48 Or temp1Asc > 57) Then
-                temp1 = "" ' not a number so delete
+            If (charCode < 48 Or charCode > 57) Then
+                ch = "" ' not a number so delete
             End If
-            temp5 = temp5 + temp1
+            digits = digits + ch
         Next i
-        temp5 = temp5
         ' Combo index 0 is passed as -1, so each combo's first entry is offset by one from the
         ' device numbering.
-        bRetCode = VaxSIPUserAgentOCX.DialCall(line, temp5, (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
+        bRetCode = VaxSIPUserAgentOCX.DialCall(line, digits, (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
         If (bRetCode = False) Then
             ErrorMessages()
         Else
@@ -209,7 +203,6 @@ Partial Public Class MainForm
     Private Sub TransferPush_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TransferPush.Click
 
         On Error Resume Next
-        Dim l1 As String
         ' Trial accounts are those whose customer number starts with "CA". The MouseMove handler
         ' upper-cases it, so a typed "ca" also matches.
         If (Mid(cusNumber.Text, 1, 2) = "CA") Then
@@ -221,18 +214,15 @@ Partial Public Class MainForm
         TransferPanel.Left = 8
         TransferPanel.Top = 145
 
-        l1 = "C:\powerdialer\bin\transfernum.ini"
         ' This reads back the last number saved by ComboBox1_SelectedIndexChanged_1.
-        EditTransferPhoneNo.Text = ReadINI("System", "Transfernum", l1)
+        EditTransferPhoneNo.Text = ReadINI("System", "Transfernum", "C:\powerdialer\bin\transfernum.ini")
 
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
 
-        Dim s As String
         EditTransferPhoneNo.Text = ComboBox1.Text
-        s = "C:\powerdialer\bin\transfernum.ini"
-        WriteINI("System", "Transfernum", EditTransferPhoneNo.Text, s)
+        WriteINI("System", "Transfernum", EditTransferPhoneNo.Text, "C:\powerdialer\bin\transfernum.ini")
 
     End Sub
 
@@ -262,10 +252,10 @@ Partial Public Class MainForm
     Private Sub BtnTransferCall_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnTransferCall.Click
 
         Dim s As String
-        Dim temp3 As String
+        Dim target As String
         Dim encLine As Integer
         Dim i As Integer
-        Dim l As Integer
+        Dim entryLength As Integer
         Dim bRetcode As Boolean
 
         If (EditTransferPhoneNo.Text = "") Then Exit Sub
@@ -273,9 +263,9 @@ Partial Public Class MainForm
         ' A 10-character entry is taken whole, even with a space in it. Any other length is cut at
         ' the first space, as in "1234 Sales" to "1234". With no space within 50 characters, the
         ' sub exits and nothing is transferred, so "12345" alone does nothing.
-        l = Len(EditTransferPhoneNo.Text)
-        If (l = 10) Then i = 11
-        If (l <> 10) Then
+        entryLength = Len(EditTransferPhoneNo.Text)
+        If (entryLength = 10) Then i = 11
+        If (entryLength <> 10) Then
             Do
                 s = Mid(EditTransferPhoneNo.Text, i, 1)
 
@@ -291,10 +281,10 @@ Partial Public Class MainForm
         End If
 
         ' A leading space makes this empty, and an empty target is passed to TransferCallEx.
-        temp3 = Mid(EditTransferPhoneNo.Text, 1, i - 1)
+        target = Mid(EditTransferPhoneNo.Text, 1, i - 1)
         i = 1
         encLine = ListLines.SelectedIndex
-        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(encLine, temp3)
+        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(encLine, target)
         If (bRetcode = False) Then
             ErrorMessages()
         End If
@@ -579,41 +569,39 @@ Partial Public Class MainForm
         ' log the incoming call
 
         ' open calllog file for append
-        Dim temp4, temp7, sOutstr, callFileName As String
+        Dim logNumber, logRow, callFileName As String
         Dim logMode As String
         Dim fs1 As StreamWriter
 
 
-        Dim DateAndTime As Date
-        DateAndTime = Date.Now
-        Dim aTime, aDate, temp2 As String
+        Dim logStamp As Date
+        logStamp = Date.Now
+        Dim logTime, logDate As String
 
-        temp2 = "hh:mm tt"
-        temp4 = "MM/dd/yy"
-        aTime = DateAndTime.ToString(temp2)
-        aDate = DateAndTime.ToString(temp4)
+        logTime = logStamp.ToString("hh:mm tt")
+        logDate = logStamp.ToString("MM/dd/yy")
 
-        temp7 = "NO CID"
+        logNumber = "NO CID"
         If (encLine = 0) Then
-            temp7 = cidLogNum1.Text
+            logNumber = cidLogNum1.Text
         End If
         If (encLine = 1) Then
-            temp7 = cidLogNum2.Text
+            logNumber = cidLogNum2.Text
         End If
 
         If (callerName = "") Then callerName = "NA"
 
         logMode = "2"
-        sOutstr = milTxT.Text + "," + temp7 + "," + calllenLab1.Text + "," + Trim(callerName) + "," + aDate + "," + aTime + "," + callDirection + "," + logMode
+        logRow = milTxT.Text + "," + logNumber + "," + calllenLab1.Text + "," + Trim(callerName) + "," + logDate + "," + logTime + "," + callDirection + "," + logMode
 
         ' open call log
         callFileName = "C:\powerdialer\logs\" + dateTxT.Text + "calllog.csv"
         fs1 = New StreamWriter(callFileName, True)
-        fs1.WriteLine(sOutstr)
+        fs1.WriteLine(logRow)
         fs1.Close()
         callFileName = "C:\powerdialer\logs\" + dateTxT.Text + dayTxT.Text + "calllog.csv"
         fs1 = New StreamWriter(callFileName, True)
-        fs1.WriteLine(sOutstr)
+        fs1.WriteLine(logRow)
         fs1.Close()
         ' end of log incoming call
 
@@ -720,41 +708,39 @@ Partial Public Class MainForm
         ' log the incoming call
         StopDialTone()
         ' open calllog file for append
-        Dim temp4, temp7, sOutstr, callFileName As String
+        Dim logNumber, logRow, callFileName As String
         Dim logMode As String
         Dim fs1 As StreamWriter
 
 
-        Dim DateAndTime As Date
-        DateAndTime = Date.Now
-        Dim aTime, aDate, temp2 As String
+        Dim logStamp As Date
+        logStamp = Date.Now
+        Dim logTime, logDate As String
 
-        temp2 = "hh:mm tt"
-        temp4 = "MM/dd/yy"
-        aTime = DateAndTime.ToString(temp2)
-        aDate = DateAndTime.ToString(temp4)
+        logTime = logStamp.ToString("hh:mm tt")
+        logDate = logStamp.ToString("MM/dd/yy")
 
-        temp7 = "NO CID"
+        logNumber = "NO CID"
         If (encLine = 0) Then
-            temp7 = cidLogNum1.Text
+            logNumber = cidLogNum1.Text
         End If
         If (encLine = 1) Then
-            temp7 = cidLogNum2.Text
+            logNumber = cidLogNum2.Text
         End If
 
         If (callerName = "") Then callerName = "NA"
 
         logMode = "1"
-        sOutstr = milTxT.Text + "," + temp7 + "," + calllenLab1.Text + "," + Trim(callerName) + "," + aDate + "," + aTime + "," + callDirection + "," + logMode
+        logRow = milTxT.Text + "," + logNumber + "," + calllenLab1.Text + "," + Trim(callerName) + "," + logDate + "," + logTime + "," + callDirection + "," + logMode
 
         ' open call log
         callFileName = "C:\powerdialer\logs\" + dateTxT.Text + "calllog.csv"
         fs1 = New StreamWriter(callFileName, True)
-        fs1.WriteLine(sOutstr)
+        fs1.WriteLine(logRow)
         fs1.Close()
         callFileName = "C:\powerdialer\logs\" + dateTxT.Text + dayTxT.Text + "calllog.csv"
         fs1 = New StreamWriter(callFileName, True)
-        fs1.WriteLine(sOutstr)
+        fs1.WriteLine(logRow)
         fs1.Close()
         ' end of log incoming call
 
