@@ -41,10 +41,10 @@ Partial Public Class MainForm
     Private Sub wavTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles wavTimer.Tick
         Err.Clear()
         On Error Resume Next
-        Dim a As Integer
-        a = 0
+        Dim nLine As Integer
+        nLine = 0
 
-        WavLabel.Text = VaxSIPUserAgentOCX.PlayWavePosition(a)
+        WavLabel.Text = VaxSIPUserAgentOCX.PlayWavePosition(nLine)
 
     End Sub
     Private Sub soundCard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles soundCard.Click
@@ -53,7 +53,7 @@ Partial Public Class MainForm
         Me.Width = 270
 
         ' Opens the Windows Sound control panel. Window style 2 starts it minimized with focus.
-        Call Shell("rundll32.exe shell32.dll,Control_RunDLL mmsys.cpl,,0", 2)
+        Call Shell("rundll32.exe shell32.dll,Control_RunDLL mmsys.cpl,,0", AppWinStyle.MinimizedFocus)
     End Sub
     ''' <summary>
     ''' Stores the redial delay in seconds, which LMtimer reads back through progCombo.
@@ -61,9 +61,7 @@ Partial Public Class MainForm
     Private Sub progCombo_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles progCombo.SelectedValueChanged
         Err.Clear()
         On Error Resume Next
-        Dim ini As String
-        ini = "c:\powerdialer\bin\clickdialer.ini"
-        WriteINI("System", "progdelay", progCombo.Text, ini)
+        WriteINI("System", "progdelay", progCombo.Text, "c:\powerdialer\bin\clickdialer.ini")
 
     End Sub
     ''' <summary>
@@ -76,11 +74,11 @@ Partial Public Class MainForm
         On Error Resume Next
         LMtimer.Enabled = False
         BtnHangUp.PerformClick()
-        Dim a As Integer
+        Dim delayMs As Integer
         If progCombo.Text = "" Then progCombo.Text = 1
         If progCombo.Text = "0" Then progCombo.Text = 1
-        a = Val(progCombo.Text) * 1000
-        Threading.Thread.Sleep(a)
+        delayMs = Val(progCombo.Text) * 1000
+        Threading.Thread.Sleep(delayMs)
         If Len(EditPhoneNo.Text) >= 10 Then BtnDial.PerformClick()
         If Len(EditPhoneNo.Text) >= 10 Then
             My.Computer.Clipboard.Clear()
@@ -97,14 +95,13 @@ Partial Public Class MainForm
     ''' to 5759. Unchecked gives the fixed "5560".
     ''' </summary>
     Private Sub CheckBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.Click
-        Dim a As String
-        Dim b = DateTime.Now
-        Dim format = "ss"
-        a = b.ToString(format)
+        Dim seconds As String
+        Dim currentTime = DateTime.Now
+        seconds = currentTime.ToString("ss")
 
         Select Case CheckBox1.CheckState
             Case CheckState.Checked
-                portLabel.Text = "57" & a
+                portLabel.Text = "57" & seconds
 
             Case CheckState.Unchecked
                 portLabel.Text = "5560"
@@ -153,51 +150,48 @@ Partial Public Class MainForm
 
     End Sub
     ''' <summary>
-    ''' Polls the click-to-call hand-off file. If the file is missing, the open fails and s1 stays
+    ''' Polls the click-to-call hand-off file. If the file is missing, the open fails and request stays
     ''' Nothing, which compares equal to "" below, so the tick ends without action.
     ''' </summary>
     Private Sub clickcalltimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clickcalltimer.Tick
         Err.Clear()
         On Error Resume Next
         Dim j As Integer
-        Dim s1 As String
-        Dim s As String
-        Dim num As Integer
-        Dim Num1 As Integer
-        Dim s3 As String
-        Dim s2 As String
+        Dim request As String
+        Dim ch As String
+        Dim charCode As Integer
+        Dim requestLength As Integer
+        Dim digits As String
 
 
         Dim myreader4 As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader("C:\powerdialer\clicktocall\callnumber.txt")
-        Dim line2 As String
-        line2 = myreader4.ReadLine()
-        s1 = line2
+        request = myreader4.ReadLine()
         myreader4.Close()
         ' The file is deleted as soon as its first line is read, so each command or number is
         ' acted on once. Any further lines in the file are dropped.
         Kill("C:\powerdialer\clicktocall\callnumber.txt")
-        If s1 = "" Then Exit Sub
-        If s1 = "#HANGUP" Then
+        If request = "" Then Exit Sub
+        If request = "#HANGUP" Then
             BtnHangUp.PerformClick()
             Exit Sub
         End If
-        If s1 = "#PAM1" Then
+        If request = "#PAM1" Then
             Pam1Click.PerformClick()
             Exit Sub
         End If
-        If s1 = "#PAM2" Then
+        If request = "#PAM2" Then
             Pam2Click.PerformClick()
             Exit Sub
         End If
-        If s1 = "#PAM3" Then
+        If request = "#PAM3" Then
             Pam3Click.PerformClick()
             Exit Sub
         End If
-        If s1 = "#PAM4" Then
+        If request = "#PAM4" Then
             Pam4Click.PerformClick()
             Exit Sub
         End If
-        If s1 = "#PAM5" Then
+        If request = "#PAM5" Then
             Pam5Click.PerformClick()
             Exit Sub
         End If
@@ -206,35 +200,34 @@ Partial Public Class MainForm
         ' Blank length limit defaults to 15. Length is measured on the raw line, punctuation
         ' included. For example, "(555) 123-4567" is 14 characters and passes.
         If byteTxT.Text = "" Then byteTxT.Text = 15
-        If Len(s1) > Val(byteTxT.Text) Then Exit Sub
+        If Len(request) > Val(byteTxT.Text) Then Exit Sub
 
 
-        s3 = s1
-        Num1 = Len(s3)
-        s = ""
-        s2 = ""
+        requestLength = Len(request)
+        ch = ""
+        digits = ""
         ' Keeps only characters with codes 48 to 57 (the digits 0 to 9). For example, "(555)
         ' 123-4567" becomes "5551234567".
-        For j = 1 To Num1
-            s = Mid(s3, j, 1)
-            num = Val(Asc(s))
-            If num < 48 Or num > 57 Then s = ""
-            s2 = s2 + s
+        For j = 1 To requestLength
+            ch = Mid(request, j, 1)
+            charCode = Val(Asc(ch))
+            If charCode < 48 Or charCode > 57 Then ch = ""
+            digits = digits + ch
         Next j
-        Dim s4 As String
-        s4 = s2
+        Dim allDigits As String
+        allDigits = digits
 
 
         ' A leading 1 is dropped and the next 10 digits are kept, so "15551234567" becomes
         ' "5551234567". Without a leading 1, every digit is kept.
-        If Mid(s4, 1, 1) = "1" Then s2 = Mid(s4, 2, 10)
-        EditPhoneNo.Text = s2
-        PhoneNumTxT.Text = s2
+        If Mid(allDigits, 1, 1) = "1" Then digits = Mid(allDigits, 2, 10)
+        EditPhoneNo.Text = digits
+        PhoneNumTxT.Text = digits
 
         ' Dials only when at least 10 digits remain. Shorter input is still shown in both boxes.
         If Len(EditPhoneNo.Text) >= 10 Then BtnDial.PerformClick()
         If Len(EditPhoneNo.Text) >= 10 Then
-            s1 = ""
+            request = ""
         End If
     End Sub
 
@@ -294,15 +287,9 @@ Partial Public Class MainForm
         If CheckIni("c:\powerdialer\bin\clickdialer.ini") = True Then LoadIniData()
 
 
-        Dim a, b As String
-
-        Dim timer = DateTime.Now
-        Dim format = "MM"
-        a = timer.ToString(format)
-        dateTxT.Text = a
-        Dim format2 = "dd"
-        b = timer.ToString(format2)
-        dayTxT.Text = b
+        Dim currentTime = DateTime.Now
+        dateTxT.Text = currentTime.ToString("MM")
+        dayTxT.Text = currentTime.ToString("dd")
         websiteCmd.Visible = False
 
 
@@ -358,9 +345,9 @@ Partial Public Class MainForm
 
             Dim result As Boolean = VaxSIPUserAgentOCX.RejectCall(CallId)
 
-            Dim mout, dout, filenamd As String
-            Dim CeeEye As String
-            Dim asco As String
+            Dim logTime, logDate, logFile As String
+            Dim logRow As String
+            Dim callerNumber As String
             If Not (result) Then
                 ErrorMessages()
             Else
@@ -369,13 +356,13 @@ Partial Public Class MainForm
                 ' Caller number for the log: row 0 uses cidLogNum1, row 1 uses cidLogNum2, and any
                 ' other row logs "NO CID". It is read before RemoveCallIdFromList, because the
                 ' selection is re-checked after that call.
-                asco = "NO CID"
+                callerNumber = "NO CID"
 
                 If ListIncomingCall.SelectedIndex = 0 Then
-                    asco = cidLogNum1.Text
+                    callerNumber = cidLogNum1.Text
                 End If
                 If ListIncomingCall.SelectedIndex = 1 Then
-                    asco = cidLogNum2.Text
+                    callerNumber = cidLogNum2.Text
                 End If
 
                 RemoveCallIdFromList(CallId)
@@ -387,35 +374,33 @@ Partial Public Class MainForm
                 RejectClick.Visible = False
                 PopUrlClick.Visible = False
                 EditPhoneNo.Text = ""
-                Dim timer = DateTime.Now
-                Dim format = "hh:mm tt"
-                Dim format2 = "MM/dd/yy"
-                mout = timer.ToString(format)
-                dout = timer.ToString(format2)
-                Dim calltime As String = "0"
-                If cidLine1.Text = "Line-1 : FREE" And cidLine2.Text = "Line-2 : FREE" Then calltime = calllenLab.Text
-                If cidLine1.Text = "Line-1 : BUSY" And cidLine2.Text = "Line-2 : FREE" Then calltime = calllenLab1.Text
+                Dim currentTime = DateTime.Now
+                logTime = currentTime.ToString("hh:mm tt")
+                logDate = currentTime.ToString("MM/dd/yy")
+                Dim callLength As String = "0"
+                If cidLine1.Text = "Line-1 : FREE" And cidLine2.Text = "Line-2 : FREE" Then callLength = calllenLab.Text
+                If cidLine1.Text = "Line-1 : BUSY" And cidLine2.Text = "Line-2 : FREE" Then callLength = calllenLab1.Text
 
                 callDirection = "I"
                 callt1.Text = "M"
                 If callerName = "" Then callerName = "NA"
                 callLogMode = "1"
 
-                ' CSV field order: milTxT, caller number, calltime, name, MM/dd/yy date, hh:mm
+                ' CSV field order: milTxT, caller number, call length, name, MM/dd/yy date, hh:mm
                 ' tt time, direction "I", and "1". The fields are joined by commas without
                 ' quoting.
-                CeeEye = milTxT.Text & "," & asco & "," & calltime & "," & Trim(callerName) & "," & dout & "," & mout & "," & callDirection & "," & callLogMode
+                logRow = milTxT.Text & "," & callerNumber & "," & callLength & "," & Trim(callerName) & "," & logDate & "," & logTime & "," & callDirection & "," & callLogMode
 
                 ' The same row is appended to the monthly file (e.g. "03calllog.csv") and then to
                 ' the daily file (e.g. "0305calllog.csv"). dateTxT and dayTxT are set once in
                 ' FirstStart, so both names use the startup date, not the reject date.
-                filenamd = ("C:\powerdialer\logs\" & dateTxT.Text & "calllog.csv")
-                Dim objWriter As New System.IO.StreamWriter(filenamd, True) ' True to append to file
-                objWriter.WriteLine(CeeEye)
+                logFile = ("C:\powerdialer\logs\" & dateTxT.Text & "calllog.csv")
+                Dim objWriter As New System.IO.StreamWriter(logFile, True) ' True to append to file
+                objWriter.WriteLine(logRow)
                 objWriter.Close()
-                filenamd = ("C:\powerdialer\logs\" & dateTxT.Text & dayTxT.Text & "calllog.csv")
-                Dim objWriterd As New System.IO.StreamWriter(filenamd, True) ' True to append to file
-                objWriterd.WriteLine(CeeEye)
+                logFile = ("C:\powerdialer\logs\" & dateTxT.Text & dayTxT.Text & "calllog.csv")
+                Dim objWriterd As New System.IO.StreamWriter(logFile, True) ' True to append to file
+                objWriterd.WriteLine(logRow)
                 objWriterd.Close()
                 callt1.Text = ""
                 CallStateTxT.Text = ""

@@ -25,10 +25,10 @@ Partial Module Module2
     ''' </summary>
     Public Function ReadINI(ByVal iSection As String, ByVal iKeyName As String, ByVal iFileName As String)
         Try
-            Dim Ret As Integer, StrTemp As New System.Text.StringBuilder(1024)
+            Dim Ret As Integer, buffer As New System.Text.StringBuilder(1024)
 
-            Ret = GetPrivateProfileString(iSection, iKeyName, "", StrTemp, StrTemp.Capacity, iFileName)
-            ReadINI = StrTemp.ToString
+            Ret = GetPrivateProfileString(iSection, iKeyName, "", buffer, buffer.Capacity, iFileName)
+            ReadINI = buffer.ToString
         Catch ex As Exception
             MsgBox(ex.Message)
             ReadINI = Nothing
