@@ -19,28 +19,28 @@ Partial Public Class MainForm
         Statustxt.Text = ""
         RejectClick.Visible = False
         PopUrlClick.Visible = False
-        Dim phonenumm, timelen As String
+        Dim logNumber, callLength As String
         Dim logRow As String
         Dim SWriter, nwriter As StreamWriter
-        Dim callDate, callTime As String
+        Dim logDate, logTime As String
         Dim fday As Date = Date.Now
-        callTime = fday.ToString("hh:mm tt")
-        callDate = fday.ToString("MM/dd/yy")
-        phonenumm = "NO CID"
+        logTime = fday.ToString("hh:mm tt")
+        logDate = fday.ToString("MM/dd/yy")
+        logNumber = "NO CID"
         If lineno = 0 Then
-            phonenumm = cidLogNum1.Text
+            logNumber = cidLogNum1.Text
         End If
         If lineno = 1 Then
-            phonenumm = cidLogNum2.Text
+            logNumber = cidLogNum2.Text
         End If
-        timelen = "0"
+        callLength = "0"
         If cidLine1.Text = "Line-1 : FREE" And cidLine2.Text = "Line-2 : FREE" Then
-            timelen = calllenLab.Text
+            callLength = calllenLab.Text
         End If
         If cidLine1.Text = "Line-1 : BUSY" And cidLine2.Text = "Line-2 : FREE" Then
-            timelen = calllenLab1.Text
+            callLength = calllenLab1.Text
         End If
-        If phonenumm = "" Then
+        If logNumber = "" Then
 
         Else
             ' callerName is a form field, so once it is set to "NA" it stays that way for later calls
@@ -51,7 +51,7 @@ Partial Public Class MainForm
             callLogMode = "1"
             ' The CSV columns are id, number, length, name, date, 12-hour time, callDirection and "1". No
             ' field is quoted, so a comma in any of them shifts the columns.
-            logRow = milTxT.Text & "," & phonenumm & "," & timelen & "," & Trim(callerName) & "," & callDate & "," & callTime & "," & callDirection & "," & callLogMode
+            logRow = milTxT.Text & "," & logNumber & "," & callLength & "," & Trim(callerName) & "," & logDate & "," & logTime & "," & callDirection & "," & callLogMode
 
             ' The same row is appended to a daily file and to a date-plus-day file. StreamWriter
             ' in append mode creates either file if it is missing.

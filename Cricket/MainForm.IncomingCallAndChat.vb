@@ -178,9 +178,9 @@ Partial Public Class MainForm
         Dim dtmCurrentTime As DateTime = DateTime.Now
         ' "hh:mm tt" gives 12-hour time such as "02:05 PM". In "MM/dd/yy" the "/" is replaced by
         ' the current culture's date separator.
-        Dim callTime As String = dtmCurrentTime.ToString("hh:mm tt")
+        Dim logTime As String = dtmCurrentTime.ToString("hh:mm tt")
 
-        Dim callDate As String = dtmCurrentTime.ToString("MM/dd/yy")
+        Dim logDate As String = dtmCurrentTime.ToString("MM/dd/yy")
 
         ' "M" marks the row as missed in both the label and the CSV direction field.
         callt1.Text = "M"
@@ -202,9 +202,9 @@ Partial Public Class MainForm
         logRow = logRow + ",0,"
         logRow = logRow + Trim(callerName)
         logRow = logRow + ","
-        logRow = logRow + callDate
+        logRow = logRow + logDate
         logRow = logRow + ","
-        logRow = logRow + callTime
+        logRow = logRow + logTime
         logRow = logRow + ","
         logRow = logRow + callDirection
         logRow = logRow + ","

@@ -677,7 +677,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub timelab_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timetick.Tick
+    Private Sub timetick_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timetick.Tick
 
         Dim callSeconds As String
         Dim hours As String

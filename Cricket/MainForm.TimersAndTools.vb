@@ -164,9 +164,9 @@ Partial Public Class MainForm
         Dim digits As String
 
 
-        Dim myreader4 As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader("C:\powerdialer\clicktocall\callnumber.txt")
-        request = myreader4.ReadLine()
-        myreader4.Close()
+        Dim reader As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader("C:\powerdialer\clicktocall\callnumber.txt")
+        request = reader.ReadLine()
+        reader.Close()
         ' The file is deleted as soon as its first line is read, so each command or number is
         ' acted on once. Any further lines in the file are dropped.
         Kill("C:\powerdialer\clicktocall\callnumber.txt")
@@ -231,7 +231,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub telCheck_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles telCheck.Click
+    Private Sub telCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles telCheck.Click
         SaveIniData()
     End Sub
 
@@ -345,9 +345,9 @@ Partial Public Class MainForm
 
             Dim result As Boolean = VaxSIPUserAgentOCX.RejectCall(CallId)
 
-            Dim logTime, logDate, logFile As String
+            Dim logTime, logDate, callFileName As String
             Dim logRow As String
-            Dim callerNumber As String
+            Dim logNumber As String
             If Not (result) Then
                 ErrorMessages()
             Else
@@ -356,13 +356,13 @@ Partial Public Class MainForm
                 ' Caller number for the log: row 0 uses cidLogNum1, row 1 uses cidLogNum2, and any
                 ' other row logs "NO CID". It is read before RemoveCallIdFromList, because the
                 ' selection is re-checked after that call.
-                callerNumber = "NO CID"
+                logNumber = "NO CID"
 
                 If ListIncomingCall.SelectedIndex = 0 Then
-                    callerNumber = cidLogNum1.Text
+                    logNumber = cidLogNum1.Text
                 End If
                 If ListIncomingCall.SelectedIndex = 1 Then
-                    callerNumber = cidLogNum2.Text
+                    logNumber = cidLogNum2.Text
                 End If
 
                 RemoveCallIdFromList(CallId)
@@ -389,17 +389,17 @@ Partial Public Class MainForm
                 ' CSV field order: milTxT, caller number, call length, name, MM/dd/yy date, hh:mm
                 ' tt time, direction "I", and "1". The fields are joined by commas without
                 ' quoting.
-                logRow = milTxT.Text & "," & callerNumber & "," & callLength & "," & Trim(callerName) & "," & logDate & "," & logTime & "," & callDirection & "," & callLogMode
+                logRow = milTxT.Text & "," & logNumber & "," & callLength & "," & Trim(callerName) & "," & logDate & "," & logTime & "," & callDirection & "," & callLogMode
 
                 ' The same row is appended to the monthly file (e.g. "03calllog.csv") and then to
                 ' the daily file (e.g. "0305calllog.csv"). dateTxT and dayTxT are set once in
                 ' FirstStart, so both names use the startup date, not the reject date.
-                logFile = ("C:\powerdialer\logs\" & dateTxT.Text & "calllog.csv")
-                Dim objWriter As New System.IO.StreamWriter(logFile, True) ' True to append to file
+                callFileName = ("C:\powerdialer\logs\" & dateTxT.Text & "calllog.csv")
+                Dim objWriter As New System.IO.StreamWriter(callFileName, True) ' True to append to file
                 objWriter.WriteLine(logRow)
                 objWriter.Close()
-                logFile = ("C:\powerdialer\logs\" & dateTxT.Text & dayTxT.Text & "calllog.csv")
-                Dim objWriterd As New System.IO.StreamWriter(logFile, True) ' True to append to file
+                callFileName = ("C:\powerdialer\logs\" & dateTxT.Text & dayTxT.Text & "calllog.csv")
+                Dim objWriterd As New System.IO.StreamWriter(callFileName, True) ' True to append to file
                 objWriterd.WriteLine(logRow)
                 objWriterd.Close()
                 callt1.Text = ""
@@ -418,14 +418,14 @@ Partial Public Class MainForm
         Err.Clear()
         On Error Resume Next
         My.Computer.Clipboard.Clear()
-        Dim myReader3 As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader("c:\powerdialer\bin\caller.txt")
+        Dim reader As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader("c:\powerdialer\bin\caller.txt")
         Dim line As String
-        line = myReader3.ReadLine()
+        line = reader.ReadLine()
         My.Computer.Clipboard.SetText(line)
-        myReader3.Close()
+        reader.Close()
     End Sub
 
-    Private Sub AWSCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AWSCheckBox.Click
+    Private Sub AWSCheckBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AWSCheckBox.Click
 
         SaveIniData()
     End Sub

@@ -41,14 +41,14 @@ Partial Public Class MainForm
             PopUrlClick.Visible = False
             EditPhoneNo.Text = ""
 
-            Dim logStamp As Date
-            logStamp = Date.Now
+            Dim currentTime As Date
+            currentTime = Date.Now
             Dim logTime, logDate, callLength As String
 
             ' The "/" in this format is replaced by the current culture's date separator. "hh" is
             ' a 12-hour clock and "tt" adds the AM/PM mark, as in "03:07 PM".
-            logTime = logStamp.ToString("hh:mm tt")
-            logDate = logStamp.ToString("MM/dd/yy")
+            logTime = currentTime.ToString("hh:mm tt")
+            logDate = currentTime.ToString("MM/dd/yy")
 
             callLength = "0"
             If (cidLine1.Text = "Line-1 : FREE") And (cidLine2.Text = "Line-2 : FREE") Then
@@ -253,7 +253,7 @@ Partial Public Class MainForm
 
         Dim s As String
         Dim target As String
-        Dim encLine As Integer
+        Dim nLine As Integer
         Dim i As Integer
         Dim entryLength As Integer
         Dim bRetcode As Boolean
@@ -283,8 +283,8 @@ Partial Public Class MainForm
         ' A leading space makes this empty, and an empty target is passed to TransferCallEx.
         target = Mid(EditTransferPhoneNo.Text, 1, i - 1)
         i = 1
-        encLine = ListLines.SelectedIndex
-        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(encLine, target)
+        nLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(nLine, target)
         If (bRetcode = False) Then
             ErrorMessages()
         End If
@@ -300,13 +300,13 @@ Partial Public Class MainForm
 
     Private Sub Pam1Click_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pam1Click.Click
 
-        Dim encLine As Integer
+        Dim nLine As Integer
         Dim bRetcode As Boolean
 
-        encLine = ListLines.SelectedIndex
+        nLine = ListLines.SelectedIndex
         ' Pam1 to Pam5 transfer the current call to the same prefixes that PamLisClick to
         ' PamLisClick4 dial (*55, *56, *57, *58, *54). Keep each pair in step.
-        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(encLine, "*55" + Trim(EditAccountUserName.Text))
+        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(nLine, "*55" + Trim(EditAccountUserName.Text))
         If (bRetcode = False) Then
             ErrorMessages()
         End If
@@ -315,7 +315,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub PamLisClick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PamLisClick.Click
-        Dim encLine As Integer
+        Dim nLine As Integer
         Dim bRetcode As Boolean
 
         cidLogNum1.Text = ""
@@ -325,8 +325,8 @@ Partial Public Class MainForm
         lisCallTxT.Text = "LIS"
         BtnHangUp.Visible = True
 
-        encLine = ListLines.SelectedIndex
-        bRetcode = VaxSIPUserAgentOCX.DialCall(encLine, "*55" + Trim(EditAccountUserName.Text), (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
+        nLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.DialCall(nLine, "*55" + Trim(EditAccountUserName.Text), (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
         If (bRetcode = False) Then
             ErrorMessages()
         Else
@@ -410,7 +410,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub PamLisClick1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PamLisClick1.Click
-        Dim encLine As Integer
+        Dim nLine As Integer
         Dim bRetcode As Boolean
 
         cidLogNum1.Text = ""
@@ -418,8 +418,8 @@ Partial Public Class MainForm
         lisCallTxT.Text = "LIS"
         BtnHangUp.Visible = True
 
-        encLine = ListLines.SelectedIndex
-        bRetcode = VaxSIPUserAgentOCX.DialCall(encLine, "*56" + Trim(EditAccountUserName.Text), (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
+        nLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.DialCall(nLine, "*56" + Trim(EditAccountUserName.Text), (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
         If (bRetcode = False) Then
             ErrorMessages()
         Else
@@ -428,7 +428,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub PamLisClick2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PamLisClick2.Click
-        Dim encLine As Integer
+        Dim nLine As Integer
         Dim bRetcode As Boolean
 
         cidLogNum1.Text = ""
@@ -436,8 +436,8 @@ Partial Public Class MainForm
         lisCallTxT.Text = "LIS"
         BtnHangUp.Visible = True
 
-        encLine = ListLines.SelectedIndex
-        bRetcode = VaxSIPUserAgentOCX.DialCall(encLine, "*57" + Trim(EditAccountUserName.Text), (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
+        nLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.DialCall(nLine, "*57" + Trim(EditAccountUserName.Text), (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
         If (bRetcode = False) Then
             ErrorMessages()
         Else
@@ -446,7 +446,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub PamLisClick3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PamLisClick3.Click
-        Dim encLine As Integer
+        Dim nLine As Integer
         Dim bRetcode As Boolean
 
         cidLogNum1.Text = ""
@@ -454,8 +454,8 @@ Partial Public Class MainForm
         lisCallTxT.Text = "LIS"
         BtnHangUp.Visible = True
 
-        encLine = ListLines.SelectedIndex
-        bRetcode = VaxSIPUserAgentOCX.DialCall(encLine, "*58" + Trim(EditAccountUserName.Text), (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
+        nLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.DialCall(nLine, "*58" + Trim(EditAccountUserName.Text), (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
         If (bRetcode = False) Then
             ErrorMessages()
         Else
@@ -464,7 +464,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub PamLisClick4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PamLisClick4.Click
-        Dim encLine As Integer
+        Dim nLine As Integer
         Dim bRetcode As Boolean
 
         cidLogNum1.Text = ""
@@ -472,8 +472,8 @@ Partial Public Class MainForm
         lisCallTxT.Text = "LIS"
         BtnHangUp.Visible = True
 
-        encLine = ListLines.SelectedIndex
-        bRetcode = VaxSIPUserAgentOCX.DialCall(encLine, "*54" + Trim(EditAccountUserName.Text), (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
+        nLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.DialCall(nLine, "*54" + Trim(EditAccountUserName.Text), (ComboAudioIn.SelectedIndex - 1), (ComboAudioOut.SelectedIndex - 1))
         If (bRetcode = False) Then
             ErrorMessages()
         Else
@@ -483,11 +483,11 @@ Partial Public Class MainForm
 
     Private Sub Pam2Click_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pam2Click.Click
 
-        Dim encLine As Integer
+        Dim nLine As Integer
         Dim bRetcode As Boolean
 
-        encLine = ListLines.SelectedIndex
-        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(encLine, "*56" + Trim(EditAccountUserName.Text))
+        nLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(nLine, "*56" + Trim(EditAccountUserName.Text))
         If (bRetcode = False) Then
             ErrorMessages()
         End If
@@ -497,11 +497,11 @@ Partial Public Class MainForm
 
     Private Sub Pam3Click_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pam3Click.Click
 
-        Dim encLine As Integer
+        Dim nLine As Integer
         Dim bRetcode As Boolean
 
-        encLine = ListLines.SelectedIndex
-        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(encLine, "*57" + Trim(EditAccountUserName.Text))
+        nLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(nLine, "*57" + Trim(EditAccountUserName.Text))
         If (bRetcode = False) Then
             ErrorMessages()
         End If
@@ -511,11 +511,11 @@ Partial Public Class MainForm
 
     Private Sub Pam4Click_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pam4Click.Click
 
-        Dim encLine As Integer
+        Dim nLine As Integer
         Dim bRetcode As Boolean
 
-        encLine = ListLines.SelectedIndex
-        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(encLine, "*58" + Trim(EditAccountUserName.Text))
+        nLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(nLine, "*58" + Trim(EditAccountUserName.Text))
         If (bRetcode = False) Then
             ErrorMessages()
         End If
@@ -525,11 +525,11 @@ Partial Public Class MainForm
 
     Private Sub Pam5Click_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pam5Click.Click
 
-        Dim encLine As Integer
+        Dim nLine As Integer
         Dim bRetcode As Boolean
 
-        encLine = ListLines.SelectedIndex
-        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(encLine, "*54" + Trim(EditAccountUserName.Text))
+        nLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.TransferCallEx(nLine, "*54" + Trim(EditAccountUserName.Text))
         If (bRetcode = False) Then
             ErrorMessages()
         End If
@@ -552,15 +552,15 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub HangupLine2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HangupLine2.Click
-        Dim encLine As Integer
+        Dim nLine As Integer
         Dim bRetcode As Boolean
 
         ListLines.SelectedIndex = 1
-        encLine = ListLines.SelectedIndex
+        nLine = ListLines.SelectedIndex
 
-        ' The log line is written even when Disconnect fails. encLine is always 1 here, so the
+        ' The log line is written even when Disconnect fails. nLine is always 1 here, so the
         ' number comes from cidLogNum2 and the mode is "2".
-        bRetcode = VaxSIPUserAgentOCX.Disconnect(encLine)
+        bRetcode = VaxSIPUserAgentOCX.Disconnect(nLine)
         If (bRetcode = False) Then
             ErrorMessages()
         End If
@@ -574,18 +574,18 @@ Partial Public Class MainForm
         Dim fs1 As StreamWriter
 
 
-        Dim logStamp As Date
-        logStamp = Date.Now
+        Dim currentTime As Date
+        currentTime = Date.Now
         Dim logTime, logDate As String
 
-        logTime = logStamp.ToString("hh:mm tt")
-        logDate = logStamp.ToString("MM/dd/yy")
+        logTime = currentTime.ToString("hh:mm tt")
+        logDate = currentTime.ToString("MM/dd/yy")
 
         logNumber = "NO CID"
-        If (encLine = 0) Then
+        If (nLine = 0) Then
             logNumber = cidLogNum1.Text
         End If
-        If (encLine = 1) Then
+        If (nLine = 1) Then
             logNumber = cidLogNum2.Text
         End If
 
@@ -694,14 +694,14 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub HangUpTran1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HangUpTran1.Click
-        Dim encLine As Integer
+        Dim nLine As Integer
         Dim bRetcode As Boolean
 
         ListLines.SelectedIndex = 0
-        encLine = ListLines.SelectedIndex
-        ' encLine is always 0 here, so the number comes from cidLogNum1 and the mode is "1". The
+        nLine = ListLines.SelectedIndex
+        ' nLine is always 0 here, so the number comes from cidLogNum1 and the mode is "1". The
         ' length is still read from calllenLab1.
-        bRetcode = VaxSIPUserAgentOCX.Disconnect(encLine)
+        bRetcode = VaxSIPUserAgentOCX.Disconnect(nLine)
         If (bRetcode = False) Then
             ErrorMessages()
         End If
@@ -713,18 +713,18 @@ Partial Public Class MainForm
         Dim fs1 As StreamWriter
 
 
-        Dim logStamp As Date
-        logStamp = Date.Now
+        Dim currentTime As Date
+        currentTime = Date.Now
         Dim logTime, logDate As String
 
-        logTime = logStamp.ToString("hh:mm tt")
-        logDate = logStamp.ToString("MM/dd/yy")
+        logTime = currentTime.ToString("hh:mm tt")
+        logDate = currentTime.ToString("MM/dd/yy")
 
         logNumber = "NO CID"
-        If (encLine = 0) Then
+        If (nLine = 0) Then
             logNumber = cidLogNum1.Text
         End If
-        If (encLine = 1) Then
+        If (nLine = 1) Then
             logNumber = cidLogNum2.Text
         End If
 
@@ -763,12 +763,12 @@ Partial Public Class MainForm
 
         On Error Resume Next
         Dim bRetcode As Boolean
-        Dim encLine As Integer
+        Dim nLine As Integer
 
         If (EditTransferPhoneNo.Text = "") Then Exit Sub
         ListLines.SelectedIndex = 0
-        encLine = ListLines.SelectedIndex
-        bRetcode = VaxSIPUserAgentOCX.UnHoldLine(encLine)
+        nLine = ListLines.SelectedIndex
+        bRetcode = VaxSIPUserAgentOCX.UnHoldLine(nLine)
         If (bRetcode = False) Then
             ErrorMessages()
         End If
@@ -777,7 +777,7 @@ Partial Public Class MainForm
     Private Sub websiteCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles websiteCmd.Click
 
         Dim ans
-        Dim str2, s2, s3 As String
+        Dim url, hostDigits, hostPrefix As String
 
         ' The clipboard is filled before the question, so it is set even on No. Clipboard.SetText
         ' throws on an empty string, and this sub has no handler.
@@ -786,15 +786,15 @@ Partial Public Class MainForm
         If ans = vbYes Then
             ' Characters 3 to 6 follow the two-letter prefix. "AB1234" gives host "pbx1234", or
             ' "dc1234" when CheckBoxDC is checked.
-            s2 = Mid(cusNumber.Text, 3, 4)
+            hostDigits = Mid(cusNumber.Text, 3, 4)
 
-            s3 = "pbx"
+            hostPrefix = "pbx"
             If (CheckBoxDC.CheckState = CheckState.Checked) Then
-                s3 = "dc"
+                hostPrefix = "dc"
             End If
-            str2 = "http://" + s3 + s2 + ".voiceportal.example"
+            url = "http://" + hostPrefix + hostDigits + ".voiceportal.example"
 
-            System.Diagnostics.Process.Start(str2)
+            System.Diagnostics.Process.Start(url)
             ' The form closes right after the portal opens.
             Me.Close()
         Else
