@@ -98,8 +98,8 @@ Partial Public Class MainForm
 
         ' Any failure in Process.Start is skipped without a message.
         On Error Resume Next
-        Dim dashedNumber, l2, l3 As String
-        Dim t2, t3 As String
+        Dim dashedNumber, l2, lineDigits As String
+        Dim nameDigits, areaCode, exchange As String
         Dim url As String = ""
         ' With no caller number, no page is opened.
         If (CIDPhone.Text = "") Then Exit Sub
@@ -112,10 +112,10 @@ Partial Public Class MainForm
         ElseIf (AppTextBox.Text = Trim("XpressTAS")) Then
             PopUrlClick.Visible = False
             Do
-                t2 = Mid(CIDNameLab.Text, 1, 10)
-            Loop Until Len(t2 >= 10)
+                nameDigits = Mid(CIDNameLab.Text, 1, 10)
+            Loop Until Len(nameDigits >= 10)
             PopUrlClick.Visible = True
-            CIDPhone.Text = t2
+            CIDPhone.Text = nameDigits
             url = "https://lx.leadmastercrm.com/lm_sp.asp?u=" + LMUser.Text + "&p=" _
             + LMPass.Text + "&w=" + LMWGroup.Text + "&phone=" + CIDPhone.Text
             System.Diagnostics.Process.Start(url)
@@ -125,12 +125,12 @@ Partial Public Class MainForm
             url = "https://secure.solve360.com/phonenumber/" & Mid(CIDPhone.Text, 1, 3) & Trim(LMPass.Text) & Mid(CIDPhone.Text, 4, 8)
             System.Diagnostics.Process.Start(url)
         ElseIf (AppTextBox.Text = Trim("less")) Then
-            t2 = Mid(CIDPhone.Text, 1, 3)
-            t3 = Mid(CIDPhone.Text, 4, 3)
-            l3 = Mid(CIDPhone.Text, 7, 4)
+            areaCode = Mid(CIDPhone.Text, 1, 3)
+            exchange = Mid(CIDPhone.Text, 4, 3)
+            lineDigits = Mid(CIDPhone.Text, 7, 4)
             ' A 10-digit "5551234567" becomes "555-123-4567". Shorter numbers leave short or empty
             ' groups, as in "555-12-".
-            dashedNumber = t2 + "-" + t3 + "-" + l3
+            dashedNumber = areaCode + "-" + exchange + "-" + lineDigits
             url = "https://www.lessannoyingcrm.com/app/Browse?Search=" + dashedNumber
             System.Diagnostics.Process.Start(url)
         Else
