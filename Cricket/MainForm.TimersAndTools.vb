@@ -210,17 +210,15 @@ Partial Public Class MainForm
         ' 123-4567" becomes "5551234567".
         For j = 1 To requestLength
             ch = Mid(request, j, 1)
-            charCode = Val(Asc(ch))
+            charCode = Asc(ch)
             If charCode < 48 Or charCode > 57 Then ch = ""
             digits = digits + ch
         Next j
-        Dim allDigits As String
-        allDigits = digits
 
 
         ' A leading 1 is dropped and the next 10 digits are kept, so "15551234567" becomes
         ' "5551234567". Without a leading 1, every digit is kept.
-        If Mid(allDigits, 1, 1) = "1" Then digits = Mid(allDigits, 2, 10)
+        If Mid(digits, 1, 1) = "1" Then digits = Mid(digits, 2, 10)
         EditPhoneNo.Text = digits
         PhoneNumTxT.Text = digits
 
